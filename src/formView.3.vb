@@ -277,7 +277,7 @@ Partial Public Class formView
         End If
 
         ' 表示
-        DataGridView1.CurrentCell = DataGridView1(0, 0)
+        If DataGridView1.RowCount > 0 Then DataGridView1.CurrentCell = DataGridView1(0, 0)
         DataGridView1.ClearSelection()
 
 
