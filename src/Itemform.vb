@@ -63,7 +63,7 @@ Public Class Itemform
         fname1, _
         Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*.csv")
             SEARCH_POINT = path.IndexOf("BPData")
-            t = path.LastIndexOf("\")
+            t = path.LastIndexOfAny("\/".ToCharArray())
             last_month = path.IndexOf("_")
             cc = path.Remove(0, t + 1)
             ' SEARCH_POINT - t - 1 is where BPData starts inside the file name, so only the prefix
@@ -83,7 +83,7 @@ Public Class Itemform
         fname1, _
         Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*.csv")
             SEARCH_POINT = path.IndexOf("BPData")
-            t = path.LastIndexOf("\")
+            t = path.LastIndexOfAny("\/".ToCharArray())
             cc = path.Remove(0, t + 1)
             fname2 = cc.Remove(SEARCH_POINT - t - 1)
             ListBox1.Items.Add(fname2)

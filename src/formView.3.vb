@@ -104,7 +104,7 @@ Partial Public Class formView
             ' indx counts from the start of the full path. Subtracting the separator position plus
             ' one turns it into a position inside the bare file name. For ".\鈴木BPData.csv" the
             ' separator is at 1 and indx is 4, so the name is cut at 4 - 2 = 2, giving "鈴木".
-            CountKurikosi = Ti.LastIndexOf("\")
+            CountKurikosi = Ti.LastIndexOfAny("\/".ToCharArray())
             indxUnder = Ti.IndexOf("_")
             pathst = Ti.Remove(0, CountKurikosi + 1)
             pathks = pathst.Remove(indx - CountKurikosi - 1)
@@ -129,7 +129,7 @@ Partial Public Class formView
         For Each G In fileList
             Ti = G
             indx = Ti.IndexOf("BPData")
-            CountKurikosi = Ti.LastIndexOf("\")
+            CountKurikosi = Ti.LastIndexOfAny("\/".ToCharArray())
             pathst = Ti.Remove(0, CountKurikosi + 1)
             pathks = pathst.Remove(indx - CountKurikosi - 1)
             ListBox1.Items.Add(pathks)

@@ -45,7 +45,7 @@ Partial Public Class formView
             filepath = fi
             cfoto = filepath.IndexOf("BPData")
 
-            rfoto = filepath.LastIndexOf("\")
+            rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
             ufoto = filepath.IndexOf("_")
             yfoto = filepath.Remove(0, rfoto + 1)
             ' cfoto and rfoto are both positions in the full path, so cfoto - rfoto - 1 is the
@@ -67,7 +67,7 @@ Partial Public Class formView
             filepath = fi
             cfoto = filepath.IndexOf("BPData")
 
-            rfoto = filepath.LastIndexOf("\")
+            rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
             yfoto = filepath.Remove(0, rfoto + 1)
             filefx = yfoto.Remove(cfoto - rfoto - 1)
             ListBox1.Items.Add(filefx)
@@ -119,7 +119,7 @@ Partial Public Class formView
                     filepath = fi
                     cfoto = filepath.IndexOf("BPData")
 
-                    rfoto = filepath.LastIndexOf("\")
+                    rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
                     ufoto = filepath.IndexOf("_")
                     yfoto = filepath.Remove(0, rfoto + 1)
                     filefx = yfoto.Remove(cfoto - rfoto - 1)
@@ -144,7 +144,7 @@ Partial Public Class formView
                     filepath = fi
                     cfoto = filepath.IndexOf("BPData")
 
-                    rfoto = filepath.LastIndexOf("\")
+                    rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
                     yfoto = filepath.Remove(0, rfoto + 1)
                     filefx = yfoto.Remove(cfoto - rfoto - 1)
                     ListBox1.Items.Add(filefx)
@@ -189,7 +189,7 @@ Partial Public Class formView
             For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
                 cfoto = filepath.IndexOf("BPData")
 
-                rfoto = filepath.LastIndexOf("\")
+                rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
                 fj = filepath.IndexOf("_")
                 yfoto = filepath.Remove(0, rfoto + 1)
                 filefx = yfoto.Remove(cfoto - rfoto - 1)
@@ -211,7 +211,7 @@ Partial Public Class formView
             For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
                 cfoto = filepath.IndexOf("BPData")
 
-                rfoto = filepath.LastIndexOf("\")
+                rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
                 yfoto = filepath.Remove(0, rfoto + 1)
                 filefx = yfoto.Remove(cfoto - rfoto - 1)
                 ListBox1.Items.Add(filefx)
@@ -245,7 +245,7 @@ Partial Public Class formView
             filepath = fi
             cfoto = filepath.IndexOf("BPData")
 
-            rfoto = filepath.LastIndexOf("\")
+            rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
             ufoto = filepath.IndexOf("_")
             yfoto = filepath.Remove(0, rfoto + 1)
             filefx = yfoto.Remove(cfoto - rfoto - 1)
@@ -262,7 +262,7 @@ Partial Public Class formView
             filepath = fi
             cfoto = filepath.IndexOf("BPData")
 
-            rfoto = filepath.LastIndexOf("\")
+            rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
             yfoto = filepath.Remove(0, rfoto + 1)
             filefx = yfoto.Remove(cfoto - rfoto - 1)
             ListBox1.Items.Add(filefx)
@@ -503,7 +503,7 @@ Partial Public Class formView
             For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
                 cfoto = filepath.IndexOf("BPData")
 
-                rfoto = filepath.LastIndexOf("\")
+                rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
                 fj = filepath.IndexOf("_")
                 yfoto = filepath.Remove(0, rfoto + 1)
                 filefx = yfoto.Remove(cfoto - rfoto - 1)
@@ -525,7 +525,7 @@ Partial Public Class formView
             For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
                 cfoto = filepath.IndexOf("BPData")
 
-                rfoto = filepath.LastIndexOf("\")
+                rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
                 yfoto = filepath.Remove(0, rfoto + 1)
                 filefx = yfoto.Remove(cfoto - rfoto - 1)
                 ListBox1.Items.Add(filefx)
