@@ -1,0 +1,32 @@
+Public Class StartTests
+
+    ''' <summary>Three records as SaveData writes them (yyyy/MM/dd under ja_JP).</summary>
+    Friend Const ThreeRecords As String =
+        "2026/11/01,60.5,120,80,70,125,82,72,頭痛" & vbCrLf &
+        "2026/11/02,61,140,90,75,0,0,0," & vbCrLf &
+        "2026/11/03,0,118,78,68,122,80,70,散歩" & vbCrLf
+
+    <Fact>
+    Public Sub OpensOnThePersonInMainTxtWithTheirRecords()
+        Using desk As New Desk("main.txt", "鈴木", "鈴木BPData.csv", ThreeRecords, "佐藤BPData.csv", "")
+            Dim view = desk.Open()
+            Assert.True(view.Visible)
+            Assert.Equal("鈴木", view.ComboBox1.Text)
+            Assert.Equal(3, view.DataGridView1.RowCount)
+            Assert.Equal("頭痛", view.DataGridView1.Rows(0).Cells(8).Value)
+            Assert.Equal({"佐藤", "鈴木"}, view.ListBox1.Items.Cast(Of String).OrderBy(Function(s) s).ToArray())
+            Assert.True(view.ListBox2.Items.Count > 0)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartsInAnEmptyFolder()
+        Using desk As New Desk("main.txt", "")
+            Dim view = desk.Open()
+            Assert.True(view.Visible)
+            Assert.Equal(0, view.DataGridView1.RowCount)
+            Assert.Equal(0, view.ComboBox1.Items.Count)
+            Assert.Empty(desk.Errors)
+        End Using
+    End Sub
+End Class
