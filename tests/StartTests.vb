@@ -14,7 +14,7 @@ Public Class StartTests
             Assert.Equal("鈴木", view.ComboBox1.Text)
             Assert.Equal(3, view.DataGridView1.RowCount)
             Assert.Equal("頭痛", view.DataGridView1.Rows(0).Cells(8).Value)
-            Assert.Equal({"佐藤", "鈴木"}, view.ListBox1.Items.Cast(Of String).OrderBy(Function(s) s).ToArray())
+            Assert.Equal({"佐藤", "鈴木"}, view.ListBox1.Items.Cast(Of String).OrderBy(Function(s) s, StringComparer.Ordinal).ToArray())
             Assert.True(view.ListBox2.Items.Count > 0)
         End Using
     End Sub
