@@ -20,8 +20,8 @@ Public Class Itemform2
         End If
 
 
-        If DBPAM.Text = "0" Then
-            DBPAM.Text = "" ' 0はnothnigに置き換え
+        If DBPAM.Text = "" Then
+            DBPAM.Text = "0"
         End If
 
 

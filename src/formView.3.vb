@@ -388,7 +388,7 @@ Partial Public Class formView
         Dim a As Integer = DataGridView1.CurrentRow.Index
         ' The grid is not reloaded after removal, so the remaining cells keep their current
         ' colours.
-        DataGridView1.Rows.RemoveAt(a)
+        CType(DataGridView1.Rows(a).DataBoundItem, DataRowView).Delete()
 
         SaveData()
         ' 再表示
