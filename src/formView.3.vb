@@ -611,16 +611,6 @@ Partial Public Class formView
                 Dim s As String = fr.ReadLine()
 
                 Dim t() As String = s.Split(splitD)
-                weightsum = weightsum + Double.Parse(t(1))
-
-                sbpamsum = sbpamsum + Integer.Parse(t(2))
-                dbpamsum = dbpamsum + Integer.Parse(t(3))
-                hramsum = hramsum + Integer.Parse(t(4))
-                sbppmsum = sbppmsum + Integer.Parse(t(5))
-                dbppmsum = dbppmsum + Integer.Parse(t(6))
-                hppmsum = hppmsum + Double.Parse(t(7))
-                countall = countall + 1
-
 
                 ' Days is truncated to whole days. With dt3 on 3/31, a reading on 3/1 gives 30 and
                 ' is inside the window, while 2/28 gives 31 and is outside. Future dates give

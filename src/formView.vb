@@ -39,6 +39,7 @@ Partial Public Class formView
     ''' </summary>
     Public Sub DateTimePicker1_ValueChanged_1(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged
         dt3 = DateTimePicker1.Value
+        PictureBox1.Invalidate()
     End Sub
 
 End Class
