@@ -66,6 +66,7 @@ Partial Public Class formView
         If FileExist = False Then
             Dim path As String = "setting.doc"
             Dim fw As New StreamWriter(path, False, Encoding.Default)
+            fw.Close()
             ListBox2.SelectedItem = "MS UI Gothic"
         End If
 
@@ -190,6 +191,7 @@ Partial Public Class formView
                 PictureBox4.BackColor = Color.FromArgb(TrackBar1.Value, TrackBar2.Value, TrackBar3.Value, TrackBar4.Value)
                 PictureBox5.BackColor = Color.FromArgb(TrackBar5.Value, TrackBar6.Value, TrackBar7.Value, TrackBar8.Value)
             Loop
+            sr3.Close()
 
         Catch ex As Exception
 
