@@ -760,6 +760,7 @@ Partial Public Class formView
     Private Sub ToolStripMenuItemFilePrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemFilePrintPreview.Click
         'プレビュー画面の実行  
         PrintPreviewDialog1.Document = PrintDocument1
+        PrintDocument1.PrintController = Nothing
 
         '縦向き印字
         PrintDocument1.DefaultPageSettings.Landscape = False       '横向き(設定可能)
@@ -777,6 +778,7 @@ Partial Public Class formView
     Private Sub ToolStripMenuItemFilePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemFilePrint.Click
         '印刷制御用のドキュメント・設定・印刷クラスの設定
         PrintDialog1.Document = PrintDocument1
+        PrintDocument1.PrintController = New Printing.StandardPrintController()
 
         '縦向き印字
         PrintDocument1.DefaultPageSettings.Landscape = False       '横向き(設定可能)

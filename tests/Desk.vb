@@ -2,8 +2,8 @@ Imports System.Text
 
 ''' <summary>
 ''' One test's own working folder, made the current directory, where the main window is opened as
-''' the start opens it. A timer answers each modal dialog the window opens, in order; a dialog
-''' with no answer left is taken for a message box, its text kept in Messages, and closed.
+''' the start opens it. A timer answers each modal dialog the window opens, in order (a dialog shown
+''' again counts again); a dialog with no answer left is taken for a message box, its text kept in Messages, and closed.
 ''' </summary>
 Public NotInheritable Class Desk
     Implements IDisposable
@@ -60,6 +60,7 @@ Public NotInheritable Class Desk
     End Sub
 
     Private Sub Tick(sender As Object, e As EventArgs) Handles timer.Tick
+        seen.RemoveAll(Function(f) Not f.Visible)
         Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(
             Function(f) f IsNot View AndAlso f.Visible AndAlso f.Modal AndAlso Not seen.Contains(f))
         If dialog Is Nothing Then Return
