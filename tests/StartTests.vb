@@ -29,4 +29,19 @@ Public Class StartTests
             Assert.Empty(desk.Errors)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub VersionMenuOpensAboutBox1()
+        Using desk As New Desk("main.txt", "")
+            Dim view = desk.Open()
+            Dim shown As String = Nothing
+            desk.Answer(Sub(f)
+                            Dim about = DirectCast(f, AboutBox1)
+                            shown = about.LabelProductName.Text & " " & about.LabelVersion.Text
+                            about.OKButton.PerformClick()
+                        End Sub)
+            view.バージョン情報AToolStripMenuItem2.PerformClick()
+            Assert.Equal("健康管理帳 バージョン 1.0.0.0", shown)
+        End Using
+    End Sub
 End Class
