@@ -2,8 +2,9 @@ Imports System.Text
 
 ''' <summary>
 ''' One test's own working folder, made the current directory, where the main window is opened as
-''' the start opens it. A timer answers each modal dialog the window opens, in order (a dialog shown
-''' again counts again); a dialog with no answer left is taken for a message box, its text kept in Messages, and closed.
+''' the start opens it. A timer answers each modal dialog the window opens, in order (a dialog
+''' shown again counts again); a dialog with no answer left is taken for a message box, its text
+''' kept in Messages, and closed.
 ''' </summary>
 Public NotInheritable Class Desk
     Implements IDisposable
