@@ -61,14 +61,14 @@ Public Class Itemform
         Dim cc As String
         For Each path In My.Computer.FileSystem.GetFiles( _
         fname1, _
-        Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*.csv")
+        Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*BPData.csv")
             SEARCH_POINT = path.IndexOf("BPData")
             t = path.LastIndexOfAny("\/".ToCharArray())
             last_month = path.IndexOf("_")
             cc = path.Remove(0, t + 1)
             ' SEARCH_POINT - t - 1 is where BPData starts inside the file name, so only the prefix
-            ' is kept; abcBPData.csv gives abc. Every .csv found must contain BPData, or IndexOf
-            ' returns -1 and Remove throws.
+            ' is kept; abcBPData.csv gives abc. Only files ending in BPData.csv are listed, so
+            ' IndexOf always finds it.
             fname2 = cc.Remove(SEARCH_POINT - t - 1)
             ComboBox1.Items.Add(fname2)
 
@@ -81,7 +81,7 @@ Public Class Itemform
         ListBox1.Items.Clear()
         For Each path In My.Computer.FileSystem.GetFiles( _
         fname1, _
-        Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*.csv")
+        Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*BPData.csv")
             SEARCH_POINT = path.IndexOf("BPData")
             t = path.LastIndexOfAny("\/".ToCharArray())
             cc = path.Remove(0, t + 1)

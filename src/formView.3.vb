@@ -96,9 +96,9 @@ Partial Public Class formView
 
 
         ComboBox1.Items.Clear()
-        ' Person names come from files named "<name>BPData.csv" in the working directory. Every
-        ' .csv here must contain "BPData", or indx is -1 and Remove throws.
-        fileList = My.Computer.FileSystem.GetFiles(TargetDirectory, FileIO.SearchOption.SearchTopLevelOnly, New String() {"*.csv"})
+        ' Person names come from files named "<name>BPData.csv" in the working directory; other
+        ' .csv files are not listed.
+        fileList = My.Computer.FileSystem.GetFiles(TargetDirectory, FileIO.SearchOption.SearchTopLevelOnly, New String() {"*BPData.csv"})
         For Each G In fileList
             Ti = G
             indx = Ti.IndexOf("BPData")
@@ -126,7 +126,7 @@ Partial Public Class formView
         ComboBox1.Text = y1
 
         ListBox1.Items.Clear()
-        fileList = My.Computer.FileSystem.GetFiles(TargetDirectory, FileIO.SearchOption.SearchTopLevelOnly, New String() {"*.csv"})
+        fileList = My.Computer.FileSystem.GetFiles(TargetDirectory, FileIO.SearchOption.SearchTopLevelOnly, New String() {"*BPData.csv"})
         For Each G In fileList
             Ti = G
             indx = Ti.IndexOf("BPData")

@@ -39,9 +39,9 @@ Partial Public Class formView
         Dim filefx As String
         Dim path1 As String = "."
         ComboBox1.Items.Clear() '上書きされるのを防ぐ
-        ' Refills the dropdown from every top-level .csv, so each .csv here must contain "BPData"
-        ' in its file name; otherwise IndexOf returns -1 and Remove throws.
-        For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
+        ' Refills the dropdown from every top-level "<name>BPData.csv", so IndexOf always finds
+        ' "BPData" in the file name.
+        For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
             filepath = fi
             cfoto = filepath.IndexOf("BPData")
 
@@ -63,7 +63,7 @@ Partial Public Class formView
         ListBox1.Items.Clear()
         ' Same name extraction as above, for the list used to pick a record to rename, delete,
         ' copy or make main.
-        For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
+        For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
             filepath = fi
             cfoto = filepath.IndexOf("BPData")
 
@@ -115,7 +115,7 @@ Partial Public Class formView
 
                 Dim path1 As String = "."
                 ComboBox1.Items.Clear() '上書きされるのを防ぐ
-                For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
+                For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
                     filepath = fi
                     cfoto = filepath.IndexOf("BPData")
 
@@ -140,7 +140,7 @@ Partial Public Class formView
                 ComboBox1.Text = str  'メインファイル表示
 
                 ListBox1.Items.Clear()
-                For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
+                For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
                     filepath = fi
                     cfoto = filepath.IndexOf("BPData")
 
@@ -186,7 +186,7 @@ Partial Public Class formView
 
 
             ComboBox1.Items.Clear() '上書きされるのを防ぐ
-            For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
+            For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
                 cfoto = filepath.IndexOf("BPData")
 
                 rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
@@ -208,7 +208,7 @@ Partial Public Class formView
             ComboBox1.Text = str  'メインファイル表示
 
             ListBox1.Items.Clear()
-            For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
+            For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
                 cfoto = filepath.IndexOf("BPData")
 
                 rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
@@ -241,7 +241,7 @@ Partial Public Class formView
         Dim filefx As String
         Dim path1 As String = "."
         ComboBox1.Items.Clear() '上書きされるのを防ぐ
-        For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
+        For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
             filepath = fi
             cfoto = filepath.IndexOf("BPData")
 
@@ -258,7 +258,7 @@ Partial Public Class formView
         sr.close()
         ComboBox1.Text = str  'メインファイル表示
         ListBox1.Items.Clear()
-        For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
+        For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
             filepath = fi
             cfoto = filepath.IndexOf("BPData")
 
@@ -500,7 +500,7 @@ Partial Public Class formView
 
 
             ComboBox1.Items.Clear() '上書きされるのを防ぐ
-            For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
+            For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
                 cfoto = filepath.IndexOf("BPData")
 
                 rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
@@ -522,7 +522,7 @@ Partial Public Class formView
             ComboBox1.Text = str  'メインファイル表示
 
             ListBox1.Items.Clear()
-            For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
+            For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
                 cfoto = filepath.IndexOf("BPData")
 
                 rfoto = filepath.LastIndexOfAny("\/".ToCharArray())

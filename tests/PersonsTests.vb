@@ -2,7 +2,7 @@ Public Class PersonsTests
 
     Private Shared Function NewDesk() As Desk
         Return New Desk("main.txt", "鈴木", "Base.lanrevo", "", "鈴木BPData.csv", StartTests.ThreeRecords,
-                        "佐藤BPData.csv", "2026/10/01,70,130,85,72,0,0,0,")
+                        "佐藤BPData.csv", "2026/10/01,70,130,85,72,0,0,0,", "memo.csv", "a,b")
     End Function
 
     Private Shared Function Names(list As IEnumerable) As String()

@@ -12,6 +12,7 @@ Public Class RecordsTests
     Public Sub AddStoresBlankAndOutOfRangeAsZero()
         Using desk = NewDesk()
             Dim view = desk.Open()
+            desk.Write("memo.csv", "a,b")
             desk.Answer(Sub(f)
                             Dim item = DirectCast(f, Itemform)
                             item.MonthCalendar1.SetDate(#11/4/2026#)

@@ -8,8 +8,9 @@ Public Class StartTests
 
     <Fact>
     Public Sub OpensOnThePersonInMainTxtWithTheirRecords()
-        Using desk As New Desk("main.txt", "鈴木", "鈴木BPData.csv", ThreeRecords, "佐藤BPData.csv", "")
+        Using desk As New Desk("main.txt", "鈴木", "鈴木BPData.csv", ThreeRecords, "佐藤BPData.csv", "", "memo.csv", "a,b")
             Dim view = desk.Open()
+            Assert.Empty(desk.Errors)
             Assert.True(view.Visible)
             Assert.Equal("鈴木", view.ComboBox1.Text)
             Assert.Equal(3, view.DataGridView1.RowCount)
