@@ -348,6 +348,8 @@ Partial Public Class formView
     Private Sub UpdateData()
         ' データ更新処理
         ' ※仮に現在行の内容を設定する
+        ' With no records there is no current row, and nothing to change or delete.
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim a As Integer = DataGridView1.CurrentRow.Index
 
         ' Each cell is read back through ToString and parsed again. An empty cell in the current
@@ -367,14 +369,15 @@ Partial Public Class formView
         Dim ret As DialogResult = f.ShowDialog()
 
         If ret = Windows.Forms.DialogResult.OK Then
+            ' As in AddData, a box that does not parse is stored as 0.
             DataGridView1.Rows(a).Cells(0).Value = f.MonthCalendar1.SelectionRange.Start
-            DataGridView1.Rows(a).Cells(1).Value = Double.Parse(f.bodyWeight.Text)
-            DataGridView1.Rows(a).Cells(2).Value = Integer.Parse(f.SBPAM.Text)
-            DataGridView1.Rows(a).Cells(3).Value = Integer.Parse(f.DBPAM.Text)
-            DataGridView1.Rows(a).Cells(4).Value = Integer.Parse(f.HRAM.Text)
-            DataGridView1.Rows(a).Cells(5).Value = Integer.Parse(f.SBPPM.Text)
-            DataGridView1.Rows(a).Cells(6).Value = Integer.Parse(f.DBPPM.Text)
-            DataGridView1.Rows(a).Cells(7).Value = Integer.Parse(f.HRPM.Text)
+            DataGridView1.Rows(a).Cells(1).Value = If(Double.TryParse(f.bodyWeight.Text, Nothing), Double.Parse(f.bodyWeight.Text), 0)
+            DataGridView1.Rows(a).Cells(2).Value = If(Integer.TryParse(f.SBPAM.Text, Nothing), Integer.Parse(f.SBPAM.Text), 0)
+            DataGridView1.Rows(a).Cells(3).Value = If(Integer.TryParse(f.DBPAM.Text, Nothing), Integer.Parse(f.DBPAM.Text), 0)
+            DataGridView1.Rows(a).Cells(4).Value = If(Integer.TryParse(f.HRAM.Text, Nothing), Integer.Parse(f.HRAM.Text), 0)
+            DataGridView1.Rows(a).Cells(5).Value = If(Integer.TryParse(f.SBPPM.Text, Nothing), Integer.Parse(f.SBPPM.Text), 0)
+            DataGridView1.Rows(a).Cells(6).Value = If(Integer.TryParse(f.DBPPM.Text, Nothing), Integer.Parse(f.DBPPM.Text), 0)
+            DataGridView1.Rows(a).Cells(7).Value = If(Integer.TryParse(f.HRPM.Text, Nothing), Integer.Parse(f.HRPM.Text), 0)
             DataGridView1.Rows(a).Cells(8).Value = f.TextBox.Text
         End If
 
@@ -387,6 +390,8 @@ Partial Public Class formView
 
     Private Sub DeleteData()
         ' データ削除処理
+        ' With no records there is no current row, and nothing to change or delete.
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim a As Integer = DataGridView1.CurrentRow.Index
         ' The grid is not reloaded after removal, so the remaining cells keep their current
         ' colours.
@@ -424,18 +429,18 @@ Partial Public Class formView
             If f.DBPPM.Text = "" Then f.DBPPM.Text = "0"
             If f.HRPM.Text = "" Then f.HRPM.Text = "0"
 
-            ' OrElse stops before Parse when the text is not numeric. Otherwise the value is
-            ' checked against 0 to 200 for weight. Anything outside becomes 0, so "abc" or "250"
-            ' are both stored as 0.
-            If Not IsNumeric(f.bodyWeight.Text) OrElse Double.Parse(f.bodyWeight.Text) > 200 Or Double.Parse(f.bodyWeight.Text) < 0 Then f.bodyWeight.Text = "0"
+            ' OrElse stops before Parse when the text does not parse (the pressures and pulses
+            ' take whole numbers). Otherwise the value is checked against 0 to 200 for weight.
+            ' Anything outside becomes 0, so "abc", "250" or a pressure of "120.5" are stored as 0.
+            If Not Double.TryParse(f.bodyWeight.Text, Nothing) OrElse Double.Parse(f.bodyWeight.Text) > 200 OrElse Double.Parse(f.bodyWeight.Text) < 0 Then f.bodyWeight.Text = "0"
             ' Blood pressure is accepted from 0 to 300.
-            If Not IsNumeric(f.SBPAM.Text) OrElse Integer.Parse(f.SBPAM.Text) > 300 Or Integer.Parse(f.SBPAM.Text) < 0 Then f.SBPAM.Text = "0"
-            If Not IsNumeric(f.DBPAM.Text) OrElse Integer.Parse(f.DBPAM.Text) > 300 Or Integer.Parse(f.DBPAM.Text) < 0 Then f.DBPAM.Text = "0"
+            If Not Integer.TryParse(f.SBPAM.Text, Nothing) OrElse Integer.Parse(f.SBPAM.Text) > 300 OrElse Integer.Parse(f.SBPAM.Text) < 0 Then f.SBPAM.Text = "0"
+            If Not Integer.TryParse(f.DBPAM.Text, Nothing) OrElse Integer.Parse(f.DBPAM.Text) > 300 OrElse Integer.Parse(f.DBPAM.Text) < 0 Then f.DBPAM.Text = "0"
             ' Pulse is accepted from 0 to 200.
-            If Not IsNumeric(f.HRAM.Text) OrElse Integer.Parse(f.HRAM.Text) > 200 Or Integer.Parse(f.HRAM.Text) < 0 Then f.HRAM.Text = "0"
-            If Not IsNumeric(f.SBPPM.Text) OrElse Integer.Parse(f.SBPPM.Text) > 300 Or Integer.Parse(f.SBPPM.Text) < 0 Then f.SBPPM.Text = "0"
-            If Not IsNumeric(f.DBPPM.Text) OrElse Integer.Parse(f.DBPPM.Text) > 300 Or Integer.Parse(f.DBPPM.Text) < 0 Then f.DBPPM.Text = "0"
-            If Not IsNumeric(f.HRPM.Text) OrElse Integer.Parse(f.HRPM.Text) > 200 Or Integer.Parse(f.HRPM.Text) < 0 Then f.HRPM.Text = "0"
+            If Not Integer.TryParse(f.HRAM.Text, Nothing) OrElse Integer.Parse(f.HRAM.Text) > 200 OrElse Integer.Parse(f.HRAM.Text) < 0 Then f.HRAM.Text = "0"
+            If Not Integer.TryParse(f.SBPPM.Text, Nothing) OrElse Integer.Parse(f.SBPPM.Text) > 300 OrElse Integer.Parse(f.SBPPM.Text) < 0 Then f.SBPPM.Text = "0"
+            If Not Integer.TryParse(f.DBPPM.Text, Nothing) OrElse Integer.Parse(f.DBPPM.Text) > 300 OrElse Integer.Parse(f.DBPPM.Text) < 0 Then f.DBPPM.Text = "0"
+            If Not Integer.TryParse(f.HRPM.Text, Nothing) OrElse Integer.Parse(f.HRPM.Text) > 200 OrElse Integer.Parse(f.HRPM.Text) < 0 Then f.HRPM.Text = "0"
             DataSet1.DataTable1.AddDataTable1Row(f.MonthCalendar1.SelectionRange.Start, Double.Parse(f.bodyWeight.Text), Integer.Parse(f.SBPAM.Text), Integer.Parse(f.DBPAM.Text), Integer.Parse(f.HRAM.Text), Integer.Parse(f.SBPPM.Text), Integer.Parse(f.DBPPM.Text), Integer.Parse(f.HRPM.Text), f.TextBox.Text)
             ' 再表示
             SaveData()

@@ -19,6 +19,8 @@ Public Class RecordsTests
                             item.bodyWeight.Text = "250"
                             item.SBPAM.Text = "132"
                             item.DBPAM.Text = "86"
+                            item.HRAM.Text = "abc"
+                            item.SBPPM.Text = "120.5"
                             item.TextBox.Text = "めまい"
                             item.buttonOK.PerformClick()
                         End Sub)
@@ -60,6 +62,7 @@ Public Class RecordsTests
                             item.DBPAM.Text = ""
                             item.HRAM.Text = ""
                             item.SBPPM.Text = "128"
+                            item.HRPM.Text = "abc"
                             item.buttonOK.PerformClick()
                         End Sub)
             view.buttonChange.PerformClick()
@@ -82,6 +85,10 @@ Public Class RecordsTests
             view.DataGridView1.CurrentCell = view.DataGridView1(0, 0)
             view.削除DToolStripMenuItem.PerformClick()
             Assert.Equal({"2026/11/03,0,118,78,68,122,80,70,散歩"}, Lines(desk))
+            view.buttonDelete.PerformClick()
+            view.buttonDelete.PerformClick()
+            view.buttonChange.PerformClick()
+            Assert.Empty(Lines(desk))
         End Using
     End Sub
 
