@@ -171,8 +171,9 @@ Partial Public Class formView
         If ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("削除する名前を選んでください", "エラー", MessageBoxButtons.OK)
         Else
-            Dim result As DialogResult = MessageBox.Show(name2 + "を削除します", "名前の削除", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button2)
-            ' Deletes the record file after the message box, whichever way the box is closed.
+            Dim result As DialogResult = MessageBox.Show(name2 + "を削除します", "名前の削除", MessageBoxButtons.OKCancel, MessageBoxIcon.None, MessageBoxDefaultButton.Button2)
+            ' Deletes the record file only when the box is closed with OK; Cancel is the default.
+            If result <> DialogResult.OK Then Exit Sub
             My.Computer.FileSystem.DeleteFile(newfile2)
             LoadData()
             Dim filepath As String
@@ -464,20 +465,20 @@ Partial Public Class formView
         If ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("コピーする名前を選んでください", "エラー", MessageBoxButtons.OK)
         Else
-            Dim result As DialogResult = MessageBox.Show(name2 + "をコピーします", "コピーの作成", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button2)
+            Dim result As DialogResult = MessageBox.Show(name2 + "をコピーします", "コピーの作成", MessageBoxButtons.OKCancel, MessageBoxIcon.None, MessageBoxDefaultButton.Button2)
+            If result <> DialogResult.OK Then Exit Sub
 
             Dim sara As Object
 
-            ' The copy's suffix is year, month and day concatenated without zero padding, with the
-            ' first two year digits removed. Its length varies, and some different month/day pairs
-            ' give the same digits.
+            ' The copy's suffix is year, month and day, month and day padded to two digits, with
+            ' the first two year digits removed: 2026/1/11 gives 260111 and 2026/11/1 gives 261101.
             Dim dt As Date = Date.Now
             Dim step1 As String
             Dim step11 = dt.Year.ToString
             step1 = step11
-            Dim step12 = dt.Month.ToString
+            Dim step12 = dt.Month.ToString("00")
             step1 = step1 + step12
-            Dim step13 = dt.Day.ToString
+            Dim step13 = dt.Day.ToString("00")
             step1 = step1 + step13
             Dim sieze As String = step1.ToString
             sara = sieze.Remove(0, 2)

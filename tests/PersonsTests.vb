@@ -75,6 +75,9 @@ Public Class PersonsTests
             Assert.Equal({"削除する名前を選んでください"}, desk.Messages)
             Assert.True(desk.Exists("鈴木BPData.csv"))
             OnSettings(view, "鈴木")
+            desk.Answer(Sub(f) f.DialogResult = DialogResult.Cancel)
+            view.Button3.PerformClick()
+            Assert.True(desk.Exists("鈴木BPData.csv"))
             view.Button3.PerformClick()
             Assert.False(desk.Exists("鈴木BPData.csv"))
             Assert.Equal("", desk.Read("main.txt"))
@@ -88,7 +91,7 @@ Public Class PersonsTests
             Dim view = desk.Open()
             OnSettings(view, "佐藤")
             view.Button5.PerformClick()
-            Dim copy = "佐藤" & (Date.Now.Year & Date.Now.Month & Date.Now.Day).Substring(2)
+            Dim copy = "佐藤" & Date.Now.ToString("yyMMdd")
             Assert.Equal(desk.Read("佐藤BPData.csv"), desk.Read(copy & "BPData.csv"))
             Assert.Contains(copy, view.ListBox1.Items.Cast(Of String))
         End Using
