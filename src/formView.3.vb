@@ -675,14 +675,15 @@ Partial Public Class formView
         If countall > 0 Then
 
 
-            ' Decimal.Round uses banker's rounding: 132.5 becomes 132 and 133.5 becomes 134.
-            Dim sysbpam As Integer = Decimal.Round(sbpamsum / counsbpsum)
-            Dim diabpam As Integer = Decimal.Round(dbpamsum / counsdbpsum)
-            Dim hram As Integer = Decimal.Round(hramsum / counthrsum)
-            Dim sysbpppm As Integer = Decimal.Round(sbppmsum / counsbppmsum)
-            Dim diabpppm As Integer = Decimal.Round(dbppmsum / countdbppmsum)
-            Dim hrppm As Integer = Decimal.Round(hppmsum / counthppmsum)
-            Dim kw As Integer = Decimal.Round(weightsum / countw)
+            ' Decimal.Round uses banker's rounding: 132.5 becomes 132 and 133.5 becomes 134. A
+            ' measure with no reading in the window shows "---", as the chart does.
+            Dim sysbpam As String = If(counsbpsum = 0, "---", CStr(Decimal.Round(sbpamsum / counsbpsum)))
+            Dim diabpam As String = If(counsdbpsum = 0, "---", CStr(Decimal.Round(dbpamsum / counsdbpsum)))
+            Dim hram As String = If(counthrsum = 0, "---", CStr(Decimal.Round(hramsum / counthrsum)))
+            Dim sysbpppm As String = If(counsbppmsum = 0, "---", CStr(Decimal.Round(sbppmsum / counsbppmsum)))
+            Dim diabpppm As String = If(countdbppmsum = 0, "---", CStr(Decimal.Round(dbppmsum / countdbppmsum)))
+            Dim hrppm As String = If(counthppmsum = 0, "---", CStr(Decimal.Round(hppmsum / counthppmsum)))
+            Dim kw As String = If(countw = 0, "---", CStr(Decimal.Round(weightsum / countw)))
 
             ' For example, this shows "128/82mmHg".
             Label7.Text = sysbpam & "/" & diabpam & "mmHg"

@@ -41,11 +41,11 @@ Public Class ChartTests
     <Fact>
     Public Sub AveCountsEachReadingInTheWindowOnce()
         Using desk As New Desk("main.txt", "鈴木", "鈴木BPData.csv",
-                               "2026/11/20,60,120,80,70,130,85,72," & vbCrLf & "2026/09/01,90,200,100,90,200,100,90," & vbCrLf)
+                               "2026/11/20,60,120,80,0,130,85,72," & vbCrLf & "2026/09/01,90,200,100,90,200,100,90," & vbCrLf)
             Dim view = desk.Open()
             view.DateTimePicker1.Value = #11/30/2026#
             view.ave()
-            Assert.Equal("120/80mmHg 70/分 130/85mmHg 72/分 60kg", Averages(view))
+            Assert.Equal("120/80mmHg ---/分 130/85mmHg 72/分 60kg", Averages(view))
         End Using
     End Sub
 End Class
