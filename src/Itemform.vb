@@ -202,7 +202,7 @@ Public Class Itemform
             Do While objStreamReader.EndOfStream = False
                 Dim oneLine As String = objStreamReader.ReadLine
 
-                result = oneLine.Split(delimiter)
+                result = oneLine.Split(delimiter, 9)
                 ' The date column must match ToShortDateString under the current culture, so saved
                 ' rows only match when written with the same short-date format.
                 If MonthCalendar1.SelectionEnd.ToShortDateString = result(0) Then

@@ -236,8 +236,8 @@ Partial Public Class formView
                     r.最低血圧＿午後.ToString & "," &
                     r.脈拍＿午後.ToString & "," &
                     r.症状など
-            ' Fields are joined with bare commas, so a comma in the note becomes a field break. On
-            ' reload only the part before it comes back as t(8).
+            ' Fields are joined with bare commas. The note is last, and the readers split a line
+            ' into at most nine fields, so a comma in the note comes back as part of t(8).
             fw.WriteLine(s)
         Next
         fw.Close()
@@ -263,7 +263,7 @@ Partial Public Class formView
 
                 ' Each line needs at least nine fields, and the numbers must parse in the current
                 ' culture. A short or malformed line throws here and ends the load.
-                Dim t() As String = s.Split(splitD)
+                Dim t() As String = s.Split(splitD, 9)
                 Me.DataSet1.DataTable1.AddDataTable1Row(
                     DateTime.Parse(t(0)),
                     Double.Parse(t(1)),

@@ -122,7 +122,7 @@ Partial Public Class formView
                 '１行読み込み、末尾に行番号+1行を追加
                 Dim Line As String = reader.ReadLine()
 
-                Dim sArray() As String = Line.Split(delimaChar)  'CSVの基準（,）でデータを分割
+                Dim sArray() As String = Line.Split(delimaChar, 9)  'CSVの基準（,）でデータを分割
 
                 Dim dt As DateTime = DateTime.Parse(CStr(sArray(0)))  '第1パラメータを日付として解析
                 Dim ts As System.TimeSpan                    ' 時間差を示す構造体を作って

@@ -21,12 +21,13 @@ Public Class RecordsTests
                             item.DBPAM.Text = "86"
                             item.HRAM.Text = "abc"
                             item.SBPPM.Text = "120.5"
-                            item.TextBox.Text = "めまい"
+                            item.TextBox.Text = "めまい,頭痛"
                             item.buttonOK.PerformClick()
                         End Sub)
             view.buttonAdd.PerformClick()
-            Assert.Equal("2026/11/04,0,132,86,0,0,0,0,めまい", Lines(desk)(3))
+            Assert.Equal("2026/11/04,0,132,86,0,0,0,0,めまい,頭痛", Lines(desk)(3))
             Assert.Equal(4, view.DataGridView1.RowCount)
+            Assert.Equal("めまい,頭痛", view.DataGridView1.Rows(3).Cells(8).Value)
         End Using
     End Sub
 
