@@ -377,9 +377,9 @@ Partial Public Class formView
                 number = number + 1
             End If
         Next
-        ' The last point gets its mark here, always ■, whatever its flag.
+        ' The last point gets its mark here, by its flag like the others.
         If (number_m > 0) Then
-            g.DrawString("■", x_font2, Brushes.Red, (60 - data_a(number_m - 1, 0)) * 15 + 50 + 12 + aa11, 420 - ((data_a(number_m - 1, 2) - 50) * 2) - 4 - 20)
+            g.DrawString(If(data_a(number_m - 1, 3) = 0, "◆", "■"), x_font2, Brushes.Red, (60 - data_a(number_m - 1, 0)) * 15 + 50 + 12 + aa11, 420 - ((data_a(number_m - 1, 2) - 50) * 2) - 4 - 20)
             max_1 = max_1 + data_a(number_m - 1, 2)
             number = number + 1
         End If
@@ -468,7 +468,7 @@ Partial Public Class formView
             End If
         Next
         If (number_m2 > 0) Then
-            g.DrawString("■", x_font2, Brushes.Red, (60 - data_min(number_m2 - 1, 0)) * 15 + 50 + 12 + aa11, 420 - ((data_min(number_m2 - 1, 2) - 50) * 2) - 4 - 20)
+            g.DrawString(If(data_min(number_m2 - 1, 3) = 0, "◆", "■"), x_font2, Brushes.Red, (60 - data_min(number_m2 - 1, 0)) * 15 + 50 + 12 + aa11, 420 - ((data_min(number_m2 - 1, 2) - 50) * 2) - 4 - 20)
 
         End If
 
@@ -502,7 +502,7 @@ Partial Public Class formView
             End If
         Next
         If (number_m3 > 0) Then
-            g.DrawString("▲", x_font2, Brushes.Blue, (60 - data_max(number_m3 - 1, 0)) * 15 + 50 + 12 + aa11, 420 - ((data_max(number_m3 - 1, 2) - 50) * 2) - 4 - 20)
+            g.DrawString(If(data_max(number_m3 - 1, 3) = 0, "▼", "▲"), x_font2, Brushes.Blue, (60 - data_max(number_m3 - 1, 0)) * 15 + 50 + 12 + aa11, 420 - ((data_max(number_m3 - 1, 2) - 50) * 2) - 4 - 20)
         End If
 
         ''体重のデータ設定

@@ -229,9 +229,9 @@ Partial Public Class formView
             End If
         Next
 
-        ' The loop stops one point short, so the last point gets its marker here.
+        ' The loop stops one point short, so the last point gets its marker here, by its flag.
         If n2 > 0 Then
-            g.DrawString("■", myFont5, Brushes.Red, (60 - strA2(n2 - 1, 0)) * 10 + 50 + 12 + 50 + y0, 470 - (strA2(n2 - 1, 2) - 50) * 2 - 4 + 30)
+            g.DrawString(If(strA2(n2 - 1, 3) = 0, "◆", "■"), myFont5, Brushes.Red, (60 - strA2(n2 - 1, 0)) * 10 + 50 + 12 + 50 + y0, 470 - (strA2(n2 - 1, 2) - 50) * 2 - 4 + 30)
         End If
 
         Dim k As Integer
@@ -316,7 +316,7 @@ Partial Public Class formView
         Next
 
         If n3 > 0 Then
-            g.DrawString("■", myFont5, Brushes.Red, (60 - strB2(n3 - 1, 0)) * 10 + 50 + 12 + 50 + y0, 470 - (strB2(n3 - 1, 2) - 50) * 2 - 4 + 30)
+            g.DrawString(If(strB2(n3 - 1, 3) = 0, "◆", "■"), myFont5, Brushes.Red, (60 - strB2(n3 - 1, 0)) * 10 + 50 + 12 + 50 + y0, 470 - (strB2(n3 - 1, 2) - 50) * 2 - 4 + 30)
         End If
 
         ' Pulse uses the same mmHg scale as pressure and has no fill.
@@ -355,7 +355,7 @@ Partial Public Class formView
         Next
 
         If n4 > 0 Then
-            g.DrawString("▲", myFont5, Brushes.Blue, (60 - strA6(n4 - 1, 0)) * 10 + 50 + 12 + 50 + y0, 470 - (strA6(n4 - 1, 2) - 50) * 2 - 4 + 30)
+            g.DrawString(If(strA6(n4 - 1, 3) = 0, "▼", "▲"), myFont5, Brushes.Blue, (60 - strA6(n4 - 1, 0)) * 10 + 50 + 12 + 50 + y0, 470 - (strA6(n4 - 1, 2) - 50) * 2 - 4 + 30)
         End If
 
 
@@ -464,7 +464,7 @@ Partial Public Class formView
         For xx = 0 To 30 Step 1
 
             ' Days with only a weight are left out of the table.
-            If strA(xx, 2) + strA(xx, 3) + strA(xx, 4) + strA(xx, 5) + strA(xx, 6) * strA(xx, 7) > 0 Then
+            If strA(xx, 2) + strA(xx, 3) + strA(xx, 4) + strA(xx, 5) + strA(xx, 6) + strA(xx, 7) > 0 Then
                 strx2(n0, 0) = strA(xx, 0)
                 strx2(n0, 1) = strA(xx, 1)
                 strx2(n0, 2) = strA(xx, 2)
