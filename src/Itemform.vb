@@ -197,74 +197,74 @@ Public Class Itemform
         exists = My.Computer.FileSystem.FileExists(fileName)
         okk = 0
         If exists = True Then
-            Dim objStreamReader As New System.IO.StreamReader(fileName, System.Text.Encoding.Default)
-            rro = 0
-            Do While objStreamReader.EndOfStream = False
-                Dim oneLine As String = objStreamReader.ReadLine
+            Using objStreamReader As New System.IO.StreamReader(fileName, System.Text.Encoding.Default)
+                rro = 0
+                Do While objStreamReader.EndOfStream = False
+                    Dim oneLine As String = objStreamReader.ReadLine
 
-                result = oneLine.Split(delimiter, 9)
-                ' The date column must match ToShortDateString under the current culture, so saved
-                ' rows only match when written with the same short-date format.
-                If MonthCalendar1.SelectionEnd.ToShortDateString = result(0) Then
-                    okk = 1
-                    ' A stored 0 means not entered, so that field stays blank, matching the
-                    ' constructor's display rule.
-                    If Double.Parse(result(1)) <> 0 Then
-                        bodyWeight.ForeColor = Color.Black
-                        bodyWeight.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
-                        bodyWeight.Text = Double.Parse(result(1))
-                        m1 = Double.Parse(result(1))
+                    result = oneLine.Split(delimiter, 9)
+                    ' The date column must match ToShortDateString under the current culture, so saved
+                    ' rows only match when written with the same short-date format.
+                    If MonthCalendar1.SelectionEnd.ToShortDateString = result(0) Then
+                        okk = 1
+                        ' A stored 0 means not entered, so that field stays blank, matching the
+                        ' constructor's display rule.
+                        If Double.Parse(result(1)) <> 0 Then
+                            bodyWeight.ForeColor = Color.Black
+                            bodyWeight.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
+                            bodyWeight.Text = Double.Parse(result(1))
+                            m1 = Double.Parse(result(1))
+                        End If
+                        If Double.Parse(result(2)) <> 0 Then
+                            SBPAM.ForeColor = Color.Black
+                            SBPAM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
+                            SBPAM.Text = Integer.Parse(result(2))
+                            m2 = Integer.Parse(result(2))
+                        End If
+                        If Double.Parse(result(3)) <> 0 Then
+                            DBPAM.ForeColor = Color.Black
+                            DBPAM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
+                            DBPAM.Text = Integer.Parse(result(3))
+                            m3 = Integer.Parse(result(3))
+                        End If
+                        If Double.Parse(result(4)) <> 0 Then
+                            HRAM.ForeColor = Color.Black
+                            HRAM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
+                            HRAM.Text = Integer.Parse(result(4))
+                            m4 = Integer.Parse(result(4))
+                        End If
+                        If Double.Parse(result(5)) <> 0 Then
+                            SBPPM.ForeColor = Color.Black
+                            SBPPM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
+                            SBPPM.Text = Integer.Parse(result(5))
+                            m5 = Integer.Parse(result(5))
+                        End If
+                        If Double.Parse(result(6)) <> 0 Then
+                            DBPPM.ForeColor = Color.Black
+                            DBPPM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
+                            DBPPM.Text = Integer.Parse(result(6))
+                            m6 = Integer.Parse(result(6))
+                        End If
+                        If Double.Parse(result(7)) <> 0 Then
+                            HRPM.ForeColor = Color.Black
+                            HRPM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
+                            HRPM.Text = Integer.Parse(result(7))
+                            m7 = Integer.Parse(result(7))
+                        End If
+                        TextBox.ForeColor = Color.Black
+                        TextBox.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
+                        TextBox.Text = result(8).ToString
+                        m8 = result(8).ToString
+                        ' Zero-based row index of the match. The loop does not stop, so with duplicate
+                        ' rows for a date the last one wins for the fields, m1 to m8 and rrok.
+                        rrok = rro
+                    Else
+                        Label9.Text = ""
                     End If
-                    If Double.Parse(result(2)) <> 0 Then
-                        SBPAM.ForeColor = Color.Black
-                        SBPAM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
-                        SBPAM.Text = Integer.Parse(result(2))
-                        m2 = Integer.Parse(result(2))
-                    End If
-                    If Double.Parse(result(3)) <> 0 Then
-                        DBPAM.ForeColor = Color.Black
-                        DBPAM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
-                        DBPAM.Text = Integer.Parse(result(3))
-                        m3 = Integer.Parse(result(3))
-                    End If
-                    If Double.Parse(result(4)) <> 0 Then
-                        HRAM.ForeColor = Color.Black
-                        HRAM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
-                        HRAM.Text = Integer.Parse(result(4))
-                        m4 = Integer.Parse(result(4))
-                    End If
-                    If Double.Parse(result(5)) <> 0 Then
-                        SBPPM.ForeColor = Color.Black
-                        SBPPM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
-                        SBPPM.Text = Integer.Parse(result(5))
-                        m5 = Integer.Parse(result(5))
-                    End If
-                    If Double.Parse(result(6)) <> 0 Then
-                        DBPPM.ForeColor = Color.Black
-                        DBPPM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
-                        DBPPM.Text = Integer.Parse(result(6))
-                        m6 = Integer.Parse(result(6))
-                    End If
-                    If Double.Parse(result(7)) <> 0 Then
-                        HRPM.ForeColor = Color.Black
-                        HRPM.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
-                        HRPM.Text = Integer.Parse(result(7))
-                        m7 = Integer.Parse(result(7))
-                    End If
-                    TextBox.ForeColor = Color.Black
-                    TextBox.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
-                    TextBox.Text = result(8).ToString
-                    m8 = result(8).ToString
-                    ' Zero-based row index of the match. The loop does not stop, so with duplicate
-                    ' rows for a date the last one wins for the fields, m1 to m8 and rrok.
-                    rrok = rro
-                Else
-                    Label9.Text = ""
-                End If
-                rro = rro + 1
-            Loop
+                    rro = rro + 1
+                Loop
 
-            objStreamReader.Close()
+            End Using
             ' Saving is blocked only when a row for the date was found. When the file is absent
             ' the button state is left as it was.
             If okk = 0 Then

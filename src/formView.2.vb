@@ -102,34 +102,35 @@ Partial Public Class formView
             Dim sr As System.IO.StreamReader
             ' Encoding.Default is the system ANSI code page, so the file must be saved in it.
             sr = New System.IO.StreamReader(path, System.Text.Encoding.Default)
-            While sr.Peek() >= 0
-                line = sr.ReadLine()
-                Dim word() As String = line.Split(strary)
-                ' The offset counts back from the day before dt4, so slot 0 is the newest day
-                ' shown. Example: dt4 is dt3 plus one day and a record is dated three days before
-                ' dt3; the span is 4 days and the record goes to slot 3.
-                Dim timess As TimeSpan = dt4.Subtract(Date.Parse(word(0)))
-                Dim new_times As Integer = timess.Days - 1
-                values3 = values & "," & CStr(new_times)
-                values = values3
-                ' Only offsets 0 to 30 are kept, so older records and records after the newest day
-                ' are dropped. When two lines share a date, the later line in the file wins.
-                If (0 <= new_times) And (new_times <= 30) Then
-                    data_m(new_times, 0) = new_times
-                    ' Fields convert to Integer on assignment, so a fractional value is rounded
-                    ' before it is averaged or plotted. Each line needs a date followed by at
-                    ' least seven fields.
-                    data_m(new_times, 1) = word(1)
-                    data_m(new_times, 2) = word(2)
-                    data_m(new_times, 3) = word(3)
-                    data_m(new_times, 4) = word(4)
-                    data_m(new_times, 5) = word(5)
-                    data_m(new_times, 6) = word(6)
-                    data_m(new_times, 7) = word(7)
-                    data_kanji(new_times, 1) = word(0)
-                End If
-            End While
-            sr.Close()
+            Using sr
+                While sr.Peek() >= 0
+                    line = sr.ReadLine()
+                    Dim word() As String = line.Split(strary)
+                    ' The offset counts back from the day before dt4, so slot 0 is the newest day
+                    ' shown. Example: dt4 is dt3 plus one day and a record is dated three days before
+                    ' dt3; the span is 4 days and the record goes to slot 3.
+                    Dim timess As TimeSpan = dt4.Subtract(Date.Parse(word(0)))
+                    Dim new_times As Integer = timess.Days - 1
+                    values3 = values & "," & CStr(new_times)
+                    values = values3
+                    ' Only offsets 0 to 30 are kept, so older records and records after the newest day
+                    ' are dropped. When two lines share a date, the later line in the file wins.
+                    If (0 <= new_times) And (new_times <= 30) Then
+                        data_m(new_times, 0) = new_times
+                        ' Fields convert to Integer on assignment, so a fractional value is rounded
+                        ' before it is averaged or plotted. Each line needs a date followed by at
+                        ' least seven fields.
+                        data_m(new_times, 1) = word(1)
+                        data_m(new_times, 2) = word(2)
+                        data_m(new_times, 3) = word(3)
+                        data_m(new_times, 4) = word(4)
+                        data_m(new_times, 5) = word(5)
+                        data_m(new_times, 6) = word(6)
+                        data_m(new_times, 7) = word(7)
+                        data_kanji(new_times, 1) = word(0)
+                    End If
+                End While
+            End Using
         End If
 
         Dim max1 As Integer = 0

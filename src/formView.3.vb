@@ -144,54 +144,54 @@ Partial Public Class formView
         ' A missing file, a short line or a bad number is swallowed here. Values already applied
         ' from earlier lines stay in place.
         Try
-            Dim sr3 As New StreamReader("setting.doc", System.Text.Encoding.Default)
+            Using sr3 As New StreamReader("setting.doc", System.Text.Encoding.Default)
 
-            ' Each line of setting.doc needs nine comma-separated fields: four integers for the
-            ' first colour, four for the second, then a font name. Every line overwrites the
-            ' previous one, so only the last valid line takes effect.
-            Do Until sr3.EndOfStream = True
+                ' Each line of setting.doc needs nine comma-separated fields: four integers for the
+                ' first colour, four for the second, then a font name. Every line overwrites the
+                ' previous one, so only the last valid line takes effect.
+                Do Until sr3.EndOfStream = True
 
-                'ReadLineでファイルを一行ずつ読み込む
-                line = sr3.ReadLine
+                    'ReadLineでファイルを一行ずつ読み込む
+                    line = sr3.ReadLine
 
-                'Ctrlを半角のカンマで区切る
-                linecc = line.Split(",")
+                    'Ctrlを半角のカンマで区切る
+                    linecc = line.Split(",")
 
-                '画面に表示する
-                Label35.Text = linecc(0)
-                Label36.Text = linecc(1)
-                Label37.Text = linecc(2)
-                Label38.Text = linecc(3)
-                Label39.Text = linecc(4)
-                Label40.Text = linecc(5)
-                Label41.Text = linecc(6)
-                Label42.Text = linecc(7)
-                Label48.Text = linecc(8)
+                    '画面に表示する
+                    Label35.Text = linecc(0)
+                    Label36.Text = linecc(1)
+                    Label37.Text = linecc(2)
+                    Label38.Text = linecc(3)
+                    Label39.Text = linecc(4)
+                    Label40.Text = linecc(5)
+                    Label41.Text = linecc(6)
+                    Label42.Text = linecc(7)
+                    Label48.Text = linecc(8)
 
-                Dim fftR As Integer = Integer.Parse(Label35.Text)
-                Dim fftG As Integer = Integer.Parse(linecc(1))
-                Dim fftB As Integer = Integer.Parse(linecc(2))
-                Dim fftH As Integer = Integer.Parse(linecc(3))
-                Dim fftR2 As Integer = Integer.Parse(linecc(4))
-                Dim fftG2 As Integer = Integer.Parse(linecc(5))
-                Dim fftB2 As Integer = Integer.Parse(linecc(6))
-                Dim fftH2 As Integer = Integer.Parse(linecc(7))
-                Dim FFT3 As String = linecc(8)
-                TrackBar1.Value = fftR
-                TrackBar2.Value = fftG
-                TrackBar3.Value = fftB
-                TrackBar4.Value = fftH
-                TrackBar5.Value = fftR2
-                TrackBar6.Value = fftG2
-                TrackBar7.Value = fftB2
-                TrackBar8.Value = fftH2
-                ' Color.FromArgb takes alpha, red, green, blue in that order, so TrackBar1 and
-                ' TrackBar5 set the alpha. Each value must be 0 to 255, and within the TrackBar's
-                ' Minimum and Maximum, or the assignment throws.
-                PictureBox4.BackColor = Color.FromArgb(TrackBar1.Value, TrackBar2.Value, TrackBar3.Value, TrackBar4.Value)
-                PictureBox5.BackColor = Color.FromArgb(TrackBar5.Value, TrackBar6.Value, TrackBar7.Value, TrackBar8.Value)
-            Loop
-            sr3.Close()
+                    Dim fftR As Integer = Integer.Parse(Label35.Text)
+                    Dim fftG As Integer = Integer.Parse(linecc(1))
+                    Dim fftB As Integer = Integer.Parse(linecc(2))
+                    Dim fftH As Integer = Integer.Parse(linecc(3))
+                    Dim fftR2 As Integer = Integer.Parse(linecc(4))
+                    Dim fftG2 As Integer = Integer.Parse(linecc(5))
+                    Dim fftB2 As Integer = Integer.Parse(linecc(6))
+                    Dim fftH2 As Integer = Integer.Parse(linecc(7))
+                    Dim FFT3 As String = linecc(8)
+                    TrackBar1.Value = fftR
+                    TrackBar2.Value = fftG
+                    TrackBar3.Value = fftB
+                    TrackBar4.Value = fftH
+                    TrackBar5.Value = fftR2
+                    TrackBar6.Value = fftG2
+                    TrackBar7.Value = fftB2
+                    TrackBar8.Value = fftH2
+                    ' Color.FromArgb takes alpha, red, green, blue in that order, so TrackBar1 and
+                    ' TrackBar5 set the alpha. Each value must be 0 to 255, and within the TrackBar's
+                    ' Minimum and Maximum, or the assignment throws.
+                    PictureBox4.BackColor = Color.FromArgb(TrackBar1.Value, TrackBar2.Value, TrackBar3.Value, TrackBar4.Value)
+                    PictureBox5.BackColor = Color.FromArgb(TrackBar5.Value, TrackBar6.Value, TrackBar7.Value, TrackBar8.Value)
+                Loop
+            End Using
 
         Catch ex As Exception
 
@@ -257,25 +257,25 @@ Partial Public Class formView
         If FileExist = True Then
             ' The table is cleared only when the file exists; otherwise it keeps its current rows.
             Me.DataSet1.DataTable1.Clear()
-            Dim fr As New StreamReader(path, System.Text.Encoding.Default)
-            Do While fr.Peek() >= 0
-                Dim s As String = fr.ReadLine()
+            Using fr As New StreamReader(path, System.Text.Encoding.Default)
+                Do While fr.Peek() >= 0
+                    Dim s As String = fr.ReadLine()
 
-                ' Each line needs at least nine fields, and the numbers must parse in the current
-                ' culture. A short or malformed line throws here and ends the load.
-                Dim t() As String = s.Split(splitD, 9)
-                Me.DataSet1.DataTable1.AddDataTable1Row(
-                    DateTime.Parse(t(0)),
-                    Double.Parse(t(1)),
-                    Integer.Parse(t(2)),
-                    Integer.Parse(t(3)),
-                    Integer.Parse(t(4)),
-                    Integer.Parse(t(5)),
-                    Integer.Parse(t(6)),
-                    Integer.Parse(t(7)),
-                    t(8).ToString)
-            Loop
-            fr.Close()
+                    ' Each line needs at least nine fields, and the numbers must parse in the current
+                    ' culture. A short or malformed line throws here and ends the load.
+                    Dim t() As String = s.Split(splitD, 9)
+                    Me.DataSet1.DataTable1.AddDataTable1Row(
+                        DateTime.Parse(t(0)),
+                        Double.Parse(t(1)),
+                        Integer.Parse(t(2)),
+                        Integer.Parse(t(3)),
+                        Integer.Parse(t(4)),
+                        Integer.Parse(t(5)),
+                        Integer.Parse(t(6)),
+                        Integer.Parse(t(7)),
+                        t(8).ToString)
+                Loop
+            End Using
         End If
 
         ' 表示
@@ -531,26 +531,11 @@ Partial Public Class formView
         Dim FileExist As Boolean
         FileExist = My.Computer.FileSystem.FileExists(path)
         If FileExist = True Then
-            Dim fr As New StreamReader(path, System.Text.Encoding.Default)
-            Do While fr.Peek() >= 0
-                Dim s As String = fr.ReadLine()
+            Using fr As New StreamReader(path, System.Text.Encoding.Default)
+                Do While fr.Peek() >= 0
+                    Dim s As String = fr.ReadLine()
 
-                Dim t() As String = s.Split(splitD)
-                weightsum = weightsum + Double.Parse(t(1))
-                If Double.Parse(t(1)) <> 0 Then
-                    countsbpam = countsbpam + 1
-                End If
-                sbpamsum = sbpamsum + Integer.Parse(t(2))
-                dbpamsum = dbpamsum + Integer.Parse(t(3))
-                hramsum = hramsum + Integer.Parse(t(4))
-                sbppmsum = sbppmsum + Integer.Parse(t(5))
-                dbppmsum = dbppmsum + Integer.Parse(t(6))
-                hppmsum = hppmsum + Integer.Parse(t(7))
-                countaram = countaram + 1
-                Dim tsum As TimeSpan = tday.Subtract(DateTime.Parse(t(0)))
-                Dim tsum2 As Integer = CInt(Convert.ToDouble(tsum.Days))
-                If tsum2 <= 30 Then
-
+                    Dim t() As String = s.Split(splitD)
                     weightsum = weightsum + Double.Parse(t(1))
                     If Double.Parse(t(1)) <> 0 Then
                         countsbpam = countsbpam + 1
@@ -562,10 +547,25 @@ Partial Public Class formView
                     dbppmsum = dbppmsum + Integer.Parse(t(6))
                     hppmsum = hppmsum + Integer.Parse(t(7))
                     countaram = countaram + 1
+                    Dim tsum As TimeSpan = tday.Subtract(DateTime.Parse(t(0)))
+                    Dim tsum2 As Integer = CInt(Convert.ToDouble(tsum.Days))
+                    If tsum2 <= 30 Then
 
-                End If
-            Loop
-            fr.Close()
+                        weightsum = weightsum + Double.Parse(t(1))
+                        If Double.Parse(t(1)) <> 0 Then
+                            countsbpam = countsbpam + 1
+                        End If
+                        sbpamsum = sbpamsum + Integer.Parse(t(2))
+                        dbpamsum = dbpamsum + Integer.Parse(t(3))
+                        hramsum = hramsum + Integer.Parse(t(4))
+                        sbppmsum = sbppmsum + Integer.Parse(t(5))
+                        dbppmsum = dbppmsum + Integer.Parse(t(6))
+                        hppmsum = hppmsum + Integer.Parse(t(7))
+                        countaram = countaram + 1
+
+                    End If
+                Loop
+            End Using
         End If
 
 
@@ -613,61 +613,61 @@ Partial Public Class formView
         Dim FileExist As Boolean
         FileExist = My.Computer.FileSystem.FileExists(path)
         If FileExist = True Then
-            Dim fr As New StreamReader(path, System.Text.Encoding.Default)
-            Do While fr.Peek() >= 0
-                Dim s As String = fr.ReadLine()
+            Using fr As New StreamReader(path, System.Text.Encoding.Default)
+                Do While fr.Peek() >= 0
+                    Dim s As String = fr.ReadLine()
 
-                Dim t() As String = s.Split(splitD)
+                    Dim t() As String = s.Split(splitD)
 
-                ' Days is truncated to whole days. With dt3 on 3/31, a reading on 3/1 gives 30 and
-                ' is inside the window, while 2/28 gives 31 and is outside. Future dates give
-                ' negative values and are always inside.
-                Dim tsum As TimeSpan = tday.Subtract(DateTime.Parse(t(0)))
-                Dim tsum2 As Integer = CInt(Convert.ToDouble(tsum.Days))
-                If tsum2 <= 30 Then
+                    ' Days is truncated to whole days. With dt3 on 3/31, a reading on 3/1 gives 30 and
+                    ' is inside the window, while 2/28 gives 31 and is outside. Future dates give
+                    ' negative values and are always inside.
+                    Dim tsum As TimeSpan = tday.Subtract(DateTime.Parse(t(0)))
+                    Dim tsum2 As Integer = CInt(Convert.ToDouble(tsum.Days))
+                    If tsum2 <= 30 Then
 
-                    weightsum = weightsum + Double.Parse(t(1))
-                    ' Counts grow only for non-zero readings, so unmeasured days add nothing to a
-                    ' divisor.
-                    If Double.Parse(t(1)) <> 0 Then
-                        countw = countw + 1
+                        weightsum = weightsum + Double.Parse(t(1))
+                        ' Counts grow only for non-zero readings, so unmeasured days add nothing to a
+                        ' divisor.
+                        If Double.Parse(t(1)) <> 0 Then
+                            countw = countw + 1
+                        End If
+
+                        sbpamsum = sbpamsum + Integer.Parse(t(2))
+                        If Integer.Parse(t(2)) <> 0 Then
+                            counsbpsum = counsbpsum + 1
+                        End If
+
+                        dbpamsum = dbpamsum + Integer.Parse(t(3))
+                        If Integer.Parse(t(3)) <> 0 Then
+                            counsdbpsum = counsdbpsum + 1
+                        End If
+
+                        hramsum = hramsum + Integer.Parse(t(4))
+                        If Integer.Parse(t(4)) <> 0 Then
+                            counthrsum = counthrsum + 1
+                        End If
+
+                        sbppmsum = sbppmsum + Integer.Parse(t(5))
+                        If Integer.Parse(t(5)) <> 0 Then
+                            counsbppmsum = counsbppmsum + 1
+                        End If
+
+                        dbppmsum = dbppmsum + Integer.Parse(t(6))
+                        If Integer.Parse(t(6)) <> 0 Then
+                            countdbppmsum = countdbppmsum + 1
+                        End If
+
+                        hppmsum = hppmsum + Integer.Parse(t(7))
+                        If Integer.Parse(t(7)) <> 0 Then
+                            counthppmsum = counthppmsum + 1
+                        End If
+
+                        countall = countall + 1
+
                     End If
-
-                    sbpamsum = sbpamsum + Integer.Parse(t(2))
-                    If Integer.Parse(t(2)) <> 0 Then
-                        counsbpsum = counsbpsum + 1
-                    End If
-
-                    dbpamsum = dbpamsum + Integer.Parse(t(3))
-                    If Integer.Parse(t(3)) <> 0 Then
-                        counsdbpsum = counsdbpsum + 1
-                    End If
-
-                    hramsum = hramsum + Integer.Parse(t(4))
-                    If Integer.Parse(t(4)) <> 0 Then
-                        counthrsum = counthrsum + 1
-                    End If
-
-                    sbppmsum = sbppmsum + Integer.Parse(t(5))
-                    If Integer.Parse(t(5)) <> 0 Then
-                        counsbppmsum = counsbppmsum + 1
-                    End If
-
-                    dbppmsum = dbppmsum + Integer.Parse(t(6))
-                    If Integer.Parse(t(6)) <> 0 Then
-                        countdbppmsum = countdbppmsum + 1
-                    End If
-
-                    hppmsum = hppmsum + Integer.Parse(t(7))
-                    If Integer.Parse(t(7)) <> 0 Then
-                        counthppmsum = counthppmsum + 1
-                    End If
-
-                    countall = countall + 1
-
-                End If
-            Loop
-            fr.Close()
+                Loop
+            End Using
         End If
 
 

@@ -117,47 +117,47 @@ Partial Public Class formView
 
 
             ' Encoding.Default is the system ANSI code page, so the CSV must be saved in it.
-            Dim reader As System.IO.StreamReader = New System.IO.StreamReader(xFilePath, System.Text.Encoding.Default)
-            While reader.Peek() >= 0
-                '１行読み込み、末尾に行番号+1行を追加
-                Dim Line As String = reader.ReadLine()
+            Using reader As System.IO.StreamReader = New System.IO.StreamReader(xFilePath, System.Text.Encoding.Default)
+                While reader.Peek() >= 0
+                    '１行読み込み、末尾に行番号+1行を追加
+                    Dim Line As String = reader.ReadLine()
 
-                Dim sArray() As String = Line.Split(delimaChar, 9)  'CSVの基準（,）でデータを分割
+                    Dim sArray() As String = Line.Split(delimaChar, 9)  'CSVの基準（,）でデータを分割
 
-                Dim dt As DateTime = DateTime.Parse(CStr(sArray(0)))  '第1パラメータを日付として解析
-                Dim ts As System.TimeSpan                    ' 時間差を示す構造体を作って
-                ts = dtTo.Subtract(dt)                      ' 現在の時間と与えた時間との差を計算
+                    Dim dt As DateTime = DateTime.Parse(CStr(sArray(0)))  '第1パラメータを日付として解析
+                    Dim ts As System.TimeSpan                    ' 時間差を示す構造体を作って
+                    ts = dtTo.Subtract(dt)                      ' 現在の時間と与えた時間との差を計算
 
-                Dim dayCount As System.Int32
-                ' Dates are expected without a time of day. ts.Days truncates, so a record at
-                ' 08:00 on the end date gives 16 hours, Days 0 and dayCount -1, and is dropped
-                ' below.
-                dayCount = Convert.ToDouble(ts.Days) - 1      ' 時間差を日数に変換して表示（通算ではなく端数を切り捨て）
-                strj = strD + "," + CStr(dayCount)
-                strD = strj
+                    Dim dayCount As System.Int32
+                    ' Dates are expected without a time of day. ts.Days truncates, so a record at
+                    ' 08:00 on the end date gives 16 hours, Days 0 and dayCount -1, and is dropped
+                    ' below.
+                    dayCount = Convert.ToDouble(ts.Days) - 1      ' 時間差を日数に変換して表示（通算ではなく端数を切り捨て）
+                    strj = strD + "," + CStr(dayCount)
+                    strD = strj
 
-                ' Only the 31 days from the end date back are kept. A later line for the same day
-                ' overwrites an earlier one.
-                If dayCount <= 30 And dayCount >= 0 Then
+                    ' Only the 31 days from the end date back are kept. A later line for the same day
+                    ' overwrites an earlier one.
+                    If dayCount <= 30 And dayCount >= 0 Then
 
-                    ' A line needs at least nine fields: date, weight, morning pressure high/low
-                    ' and pulse, evening pressure high/low and pulse, then notes. A short line or
-                    ' a blank number throws and ends the page.
-                    strA(dayCount, 0) = dayCount
-                    strA(dayCount, 1) = CDbl(sArray(1))
-                    strA(dayCount, 2) = CDbl(sArray(2))
-                    strA(dayCount, 3) = CDbl(sArray(3))
-                    strA(dayCount, 4) = CDbl(sArray(4))
-                    strA(dayCount, 5) = CDbl(sArray(5))
-                    strA(dayCount, 6) = CDbl(sArray(6))
+                        ' A line needs at least nine fields: date, weight, morning pressure high/low
+                        ' and pulse, evening pressure high/low and pulse, then notes. A short line or
+                        ' a blank number throws and ends the page.
+                        strA(dayCount, 0) = dayCount
+                        strA(dayCount, 1) = CDbl(sArray(1))
+                        strA(dayCount, 2) = CDbl(sArray(2))
+                        strA(dayCount, 3) = CDbl(sArray(3))
+                        strA(dayCount, 4) = CDbl(sArray(4))
+                        strA(dayCount, 5) = CDbl(sArray(5))
+                        strA(dayCount, 6) = CDbl(sArray(6))
 
-                    strA(dayCount, 7) = CDbl(sArray(7))
-                    strk(dayCount, 1) = sArray(0)
-                    strk(dayCount, 2) = sArray(8)
+                        strA(dayCount, 7) = CDbl(sArray(7))
+                        strk(dayCount, 1) = sArray(0)
+                        strk(dayCount, 2) = sArray(8)
 
-                End If
-            End While
-            reader.Close()
+                    End If
+                End While
+            End Using
 
 
         End If
