@@ -36,14 +36,13 @@ Public Class Itemform
     End Sub
     Private Sub Itemform_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim path As String                  '// ファイル名（フルパス）
-        Dim SEARCH_POINT As Integer         '// 検索文字位置
-        Dim last_month As Integer
+        Dim indxBPData As Integer         '// 検索文字位置
         Dim settingExists As Boolean
         Dim counter As System.DateTime      'カウンター計算用日時
         Dim today As System.DateTime        '今日の日時
         Dim yen As System.TimeSpan          '差額計算用日時
         Dim d As Integer
-        Dim t As Integer
+        Dim indxSeparator As Integer
         settingExists = My.Computer.FileSystem.FileExists("setting.doc")
         d = 0
         today = System.DateTime.Now         'sysdateから取得
@@ -55,22 +54,21 @@ Public Class Itemform
         Dim result() As String
         Dim fname As String
         Dim fname1 As String
-        Dim fname2 As String
+        Dim personName As String
         fname1 = "."
         ComboBox1.Items.Clear()
-        Dim cc As String
+        Dim fileName As String
         For Each path In My.Computer.FileSystem.GetFiles( _
         fname1, _
         Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*BPData.csv")
-            SEARCH_POINT = path.IndexOf("BPData")
-            t = path.LastIndexOfAny("\/".ToCharArray())
-            last_month = path.IndexOf("_")
-            cc = path.Remove(0, t + 1)
-            ' SEARCH_POINT - t - 1 is where BPData starts inside the file name, so only the prefix
-            ' is kept; abcBPData.csv gives abc. Only files ending in BPData.csv are listed, so
-            ' IndexOf always finds it.
-            fname2 = cc.Remove(SEARCH_POINT - t - 1)
-            ComboBox1.Items.Add(fname2)
+            indxBPData = path.IndexOf("BPData")
+            indxSeparator = path.LastIndexOfAny("\/".ToCharArray())
+            fileName = path.Remove(0, indxSeparator + 1)
+            ' indxBPData - indxSeparator - 1 is where BPData starts inside the file name, so only
+            ' the prefix is kept; abcBPData.csv gives abc. Only files ending in BPData.csv are
+            ' listed, so IndexOf always finds it.
+            personName = fileName.Remove(indxBPData - indxSeparator - 1)
+            ComboBox1.Items.Add(personName)
 
         Next
         ' main.txt must exist in the working folder. Its first line becomes the combo box text.
@@ -82,11 +80,11 @@ Public Class Itemform
         For Each path In My.Computer.FileSystem.GetFiles( _
         fname1, _
         Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*BPData.csv")
-            SEARCH_POINT = path.IndexOf("BPData")
-            t = path.LastIndexOfAny("\/".ToCharArray())
-            cc = path.Remove(0, t + 1)
-            fname2 = cc.Remove(SEARCH_POINT - t - 1)
-            ListBox1.Items.Add(fname2)
+            indxBPData = path.IndexOf("BPData")
+            indxSeparator = path.LastIndexOfAny("\/".ToCharArray())
+            fileName = path.Remove(0, indxSeparator + 1)
+            personName = fileName.Remove(indxBPData - indxSeparator - 1)
+            ListBox1.Items.Add(personName)
 
         Next
         ' Runs after the constructor has set the fields, so the saved file takes over what the

@@ -79,7 +79,7 @@ Partial Public Class formView
         Dim kn As Integer = CInt(Convert.ToDouble(ts.Days))
 
         '更新
-        Dim CountKurikosi As Integer = 0
+        Dim indxSeparator As Integer = 0
 
         'メインデータを読み込む
         LoadData()
@@ -87,12 +87,10 @@ Partial Public Class formView
         '名前リストを作る
         Dim TargetDirectory As String = "."
         Dim fileList As IEnumerable(Of String)
-        Dim indx As Integer
-        Dim indxUnder As Integer
+        Dim indxBPData As Integer
         Dim Ti As String
-        Dim TiShort As String
-        Dim pathst As String
-        Dim pathks As String
+        Dim fileName As String
+        Dim personName As String
 
 
         ComboBox1.Items.Clear()
@@ -101,15 +99,15 @@ Partial Public Class formView
         fileList = My.Computer.FileSystem.GetFiles(TargetDirectory, FileIO.SearchOption.SearchTopLevelOnly, New String() {"*BPData.csv"})
         For Each G In fileList
             Ti = G
-            indx = Ti.IndexOf("BPData")
-            ' indx counts from the start of the full path. Subtracting the separator position plus
-            ' one turns it into a position inside the bare file name. For ".\鈴木BPData.csv" the
-            ' separator is at 1 and indx is 4, so the name is cut at 4 - 2 = 2, giving "鈴木".
-            CountKurikosi = Ti.LastIndexOfAny("\/".ToCharArray())
-            indxUnder = Ti.IndexOf("_")
-            pathst = Ti.Remove(0, CountKurikosi + 1)
-            pathks = pathst.Remove(indx - CountKurikosi - 1)
-            ComboBox1.Items.Add(pathks)
+            indxBPData = Ti.IndexOf("BPData")
+            ' indxBPData counts from the start of the full path. Subtracting the separator position
+            ' plus one turns it into a position inside the bare file name. For ".\鈴木BPData.csv"
+            ' the separator is at 1 and indxBPData is 4, so the name is cut at 4 - 2 = 2, giving
+            ' "鈴木".
+            indxSeparator = Ti.LastIndexOfAny("\/".ToCharArray())
+            fileName = Ti.Remove(0, indxSeparator + 1)
+            personName = fileName.Remove(indxBPData - indxSeparator - 1)
+            ComboBox1.Items.Add(personName)
 
         Next
 
@@ -129,11 +127,11 @@ Partial Public Class formView
         fileList = My.Computer.FileSystem.GetFiles(TargetDirectory, FileIO.SearchOption.SearchTopLevelOnly, New String() {"*BPData.csv"})
         For Each G In fileList
             Ti = G
-            indx = Ti.IndexOf("BPData")
-            CountKurikosi = Ti.LastIndexOfAny("\/".ToCharArray())
-            pathst = Ti.Remove(0, CountKurikosi + 1)
-            pathks = pathst.Remove(indx - CountKurikosi - 1)
-            ListBox1.Items.Add(pathks)
+            indxBPData = Ti.IndexOf("BPData")
+            indxSeparator = Ti.LastIndexOfAny("\/".ToCharArray())
+            fileName = Ti.Remove(0, indxSeparator + 1)
+            personName = fileName.Remove(indxBPData - indxSeparator - 1)
+            ListBox1.Items.Add(personName)
 
         Next
 

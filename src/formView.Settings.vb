@@ -32,27 +32,26 @@ Partial Public Class formView
         LoadData()
         Dim filepath As String
         filepath = ".\main.txt"
-        Dim cfoto As Integer
-        Dim rfoto As New Integer
-        Dim ufoto As Integer
-        Dim yfoto As String
-        Dim filefx As String
+        Dim indxBPData As Integer
+        Dim indxSeparator As Integer
+        Dim fileName As String
+        Dim personName As String
         Dim path1 As String = "."
         ComboBox1.Items.Clear() '上書きされるのを防ぐ
         ' Refills the dropdown from every top-level "<name>BPData.csv", so IndexOf always finds
         ' "BPData" in the file name.
         For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
             filepath = fi
-            cfoto = filepath.IndexOf("BPData")
+            indxBPData = filepath.IndexOf("BPData")
 
-            rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
-            ufoto = filepath.IndexOf("_")
-            yfoto = filepath.Remove(0, rfoto + 1)
-            ' cfoto and rfoto are both positions in the full path, so cfoto - rfoto - 1 is the
-            ' position of "BPData" inside the bare file name. For "C:\d\AbcBPData.csv", rfoto is 4
-            ' and cfoto is 8, yfoto is "AbcBPData.csv", and Remove(3) leaves "Abc".
-            filefx = yfoto.Remove(cfoto - rfoto - 1)
-            ComboBox1.Items.Add(filefx)
+            indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
+            fileName = filepath.Remove(0, indxSeparator + 1)
+            ' indxBPData and indxSeparator are both positions in the full path, so
+            ' indxBPData - indxSeparator - 1 is the position of "BPData" inside the bare file name.
+            ' For "C:\d\AbcBPData.csv", indxSeparator is 4 and indxBPData is 8, fileName is
+            ' "AbcBPData.csv", and Remove(3) leaves "Abc".
+            personName = fileName.Remove(indxBPData - indxSeparator - 1)
+            ComboBox1.Items.Add(personName)
         Next
         ' The first line of main.txt holds the name of the record that opens by default. ReadLine
         ' returns Nothing for an empty file, which shows as an empty dropdown.
@@ -65,12 +64,12 @@ Partial Public Class formView
         ' copy or make main.
         For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
             filepath = fi
-            cfoto = filepath.IndexOf("BPData")
+            indxBPData = filepath.IndexOf("BPData")
 
-            rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
-            yfoto = filepath.Remove(0, rfoto + 1)
-            filefx = yfoto.Remove(cfoto - rfoto - 1)
-            ListBox1.Items.Add(filefx)
+            indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
+            fileName = filepath.Remove(0, indxSeparator + 1)
+            personName = fileName.Remove(indxBPData - indxSeparator - 1)
+            ListBox1.Items.Add(personName)
         Next
         TextBox1.Clear()
     End Sub
@@ -107,25 +106,23 @@ Partial Public Class formView
 
                 Dim filepath As String
                 filepath = ".\main.txt"
-                Dim cfoto As Integer
-                Dim rfoto As New Integer
-                Dim ufoto As Integer
-                Dim yfoto As String
-                Dim filefx As String
+                Dim indxBPData As Integer
+                Dim indxSeparator As Integer
+                Dim fileName As String
+                Dim personName As String
 
                 Dim path1 As String = "."
                 ComboBox1.Items.Clear() '上書きされるのを防ぐ
                 For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
                     filepath = fi
-                    cfoto = filepath.IndexOf("BPData")
+                    indxBPData = filepath.IndexOf("BPData")
 
-                    rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
-                    ufoto = filepath.IndexOf("_")
-                    yfoto = filepath.Remove(0, rfoto + 1)
-                    filefx = yfoto.Remove(cfoto - rfoto - 1)
-                    ComboBox1.Items.Add(filefx)
+                    indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
+                    fileName = filepath.Remove(0, indxSeparator + 1)
+                    personName = fileName.Remove(indxBPData - indxSeparator - 1)
+                    ComboBox1.Items.Add(personName)
                     'という所から、「BPデータ」までの位置を数える。
-                    'その位置の数字に応じて、抜き出されたもの(yfoto)から「BPデータ」以降を消す。
+                    'その位置の数字に応じて、抜き出されたもの(fileName)から「BPデータ」以降を消す。
                 Next
 
                 Dim sr As New System.IO.StreamReader(".\main.txt", System.Text.Encoding.Default)
@@ -142,12 +139,12 @@ Partial Public Class formView
                 ListBox1.Items.Clear()
                 For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
                     filepath = fi
-                    cfoto = filepath.IndexOf("BPData")
+                    indxBPData = filepath.IndexOf("BPData")
 
-                    rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
-                    yfoto = filepath.Remove(0, rfoto + 1)
-                    filefx = yfoto.Remove(cfoto - rfoto - 1)
-                    ListBox1.Items.Add(filefx)
+                    indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
+                    fileName = filepath.Remove(0, indxSeparator + 1)
+                    personName = fileName.Remove(indxBPData - indxSeparator - 1)
+                    ListBox1.Items.Add(personName)
                 Next
 
                 TextBox1.Clear()
@@ -178,23 +175,23 @@ Partial Public Class formView
             LoadData()
             Dim filepath As String
             filepath = ".\main.txt"
-            Dim cfoto As Integer
-            Dim rfoto As New Integer
-            Dim yfoto As String
-            Dim filefx As String
+            Dim indxBPData As Integer
+            Dim indxSeparator As Integer
+            Dim fileName As String
+            Dim personName As String
 
             Dim path1 As String = "."
 
 
             ComboBox1.Items.Clear() '上書きされるのを防ぐ
             For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
-                cfoto = filepath.IndexOf("BPData")
+                indxBPData = filepath.IndexOf("BPData")
 
-                rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
+                indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
                 fj = filepath.IndexOf("_")
-                yfoto = filepath.Remove(0, rfoto + 1)
-                filefx = yfoto.Remove(cfoto - rfoto - 1)
-                ComboBox1.Items.Add(filefx)
+                fileName = filepath.Remove(0, indxSeparator + 1)
+                personName = fileName.Remove(indxBPData - indxSeparator - 1)
+                ComboBox1.Items.Add(personName)
             Next
 
             Dim sr As New System.IO.StreamReader(".\main.txt", System.Text.Encoding.Default)
@@ -210,12 +207,12 @@ Partial Public Class formView
 
             ListBox1.Items.Clear()
             For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
-                cfoto = filepath.IndexOf("BPData")
+                indxBPData = filepath.IndexOf("BPData")
 
-                rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
-                yfoto = filepath.Remove(0, rfoto + 1)
-                filefx = yfoto.Remove(cfoto - rfoto - 1)
-                ListBox1.Items.Add(filefx)
+                indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
+                fileName = filepath.Remove(0, indxSeparator + 1)
+                personName = fileName.Remove(indxBPData - indxSeparator - 1)
+                ListBox1.Items.Add(personName)
             Next
         End If
     End Sub
@@ -235,24 +232,22 @@ Partial Public Class formView
         LoadData()
         Dim filepath As String
         filepath = ".\main.txt"
-        Dim cfoto As Integer
-        Dim rfoto As New Integer
-        Dim ufoto As Integer
-        Dim yfoto As String
-        Dim filefx As String
+        Dim indxBPData As Integer
+        Dim indxSeparator As Integer
+        Dim fileName As String
+        Dim personName As String
         Dim path1 As String = "."
         ComboBox1.Items.Clear() '上書きされるのを防ぐ
         For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
             filepath = fi
-            cfoto = filepath.IndexOf("BPData")
+            indxBPData = filepath.IndexOf("BPData")
 
-            rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
-            ufoto = filepath.IndexOf("_")
-            yfoto = filepath.Remove(0, rfoto + 1)
-            filefx = yfoto.Remove(cfoto - rfoto - 1)
-            ComboBox1.Items.Add(filefx)
+            indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
+            fileName = filepath.Remove(0, indxSeparator + 1)
+            personName = fileName.Remove(indxBPData - indxSeparator - 1)
+            ComboBox1.Items.Add(personName)
             'という所から、「BPデータ」までの位置を数える。
-            'その位置の数字に応じて、抜き出されたもの(yfoto)から「BPデータ」以降を消す。
+            'その位置の数字に応じて、抜き出されたもの(fileName)から「BPデータ」以降を消す。
         Next
         Dim sr As New System.IO.StreamReader(".\main.txt", System.Text.Encoding.Default)
         Dim str As String = sr.ReadLine()
@@ -261,12 +256,12 @@ Partial Public Class formView
         ListBox1.Items.Clear()
         For Each fi As String In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
             filepath = fi
-            cfoto = filepath.IndexOf("BPData")
+            indxBPData = filepath.IndexOf("BPData")
 
-            rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
-            yfoto = filepath.Remove(0, rfoto + 1)
-            filefx = yfoto.Remove(cfoto - rfoto - 1)
-            ListBox1.Items.Add(filefx)
+            indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
+            fileName = filepath.Remove(0, indxSeparator + 1)
+            personName = fileName.Remove(indxBPData - indxSeparator - 1)
+            ListBox1.Items.Add(personName)
         Next
     End Sub
 
@@ -492,23 +487,23 @@ Partial Public Class formView
             MessageBox.Show(name2 + "のコピーとして" & newefile4 & "を作成しました", "コピー", MessageBoxButtons.OK)
             Dim filepath As String
             filepath = ".\main.txt"
-            Dim cfoto As Integer
-            Dim rfoto As New Integer
-            Dim yfoto As String
-            Dim filefx As String
+            Dim indxBPData As Integer
+            Dim indxSeparator As Integer
+            Dim fileName As String
+            Dim personName As String
 
             Dim path1 As String = "."
 
 
             ComboBox1.Items.Clear() '上書きされるのを防ぐ
             For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
-                cfoto = filepath.IndexOf("BPData")
+                indxBPData = filepath.IndexOf("BPData")
 
-                rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
+                indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
                 fj = filepath.IndexOf("_")
-                yfoto = filepath.Remove(0, rfoto + 1)
-                filefx = yfoto.Remove(cfoto - rfoto - 1)
-                ComboBox1.Items.Add(filefx)
+                fileName = filepath.Remove(0, indxSeparator + 1)
+                personName = fileName.Remove(indxBPData - indxSeparator - 1)
+                ComboBox1.Items.Add(personName)
             Next
 
             Dim sr As New System.IO.StreamReader(".\main.txt", System.Text.Encoding.Default)
@@ -524,12 +519,12 @@ Partial Public Class formView
 
             ListBox1.Items.Clear()
             For Each filepath In My.Computer.FileSystem.GetFiles(path1, FileIO.SearchOption.SearchTopLevelOnly, "*BPData.csv")
-                cfoto = filepath.IndexOf("BPData")
+                indxBPData = filepath.IndexOf("BPData")
 
-                rfoto = filepath.LastIndexOfAny("\/".ToCharArray())
-                yfoto = filepath.Remove(0, rfoto + 1)
-                filefx = yfoto.Remove(cfoto - rfoto - 1)
-                ListBox1.Items.Add(filefx)
+                indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
+                fileName = filepath.Remove(0, indxSeparator + 1)
+                personName = fileName.Remove(indxBPData - indxSeparator - 1)
+                ListBox1.Items.Add(personName)
             Next
 
             TextBox1.Clear()
