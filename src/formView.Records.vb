@@ -166,23 +166,22 @@ Partial Public Class formView
                     Label42.Text = linecc(7)
                     Label48.Text = linecc(8)
 
-                    Dim fftR As Integer = Integer.Parse(Label35.Text)
-                    Dim fftG As Integer = Integer.Parse(linecc(1))
-                    Dim fftB As Integer = Integer.Parse(linecc(2))
-                    Dim fftH As Integer = Integer.Parse(linecc(3))
-                    Dim fftR2 As Integer = Integer.Parse(linecc(4))
-                    Dim fftG2 As Integer = Integer.Parse(linecc(5))
-                    Dim fftB2 As Integer = Integer.Parse(linecc(6))
-                    Dim fftH2 As Integer = Integer.Parse(linecc(7))
-                    Dim FFT3 As String = linecc(8)
-                    TrackBar1.Value = fftR
-                    TrackBar2.Value = fftG
-                    TrackBar3.Value = fftB
-                    TrackBar4.Value = fftH
-                    TrackBar5.Value = fftR2
-                    TrackBar6.Value = fftG2
-                    TrackBar7.Value = fftB2
-                    TrackBar8.Value = fftH2
+                    Dim columnAlpha As Integer = Integer.Parse(Label35.Text)
+                    Dim columnRed As Integer = Integer.Parse(linecc(1))
+                    Dim columnGreen As Integer = Integer.Parse(linecc(2))
+                    Dim columnBlue As Integer = Integer.Parse(linecc(3))
+                    Dim bandAlpha As Integer = Integer.Parse(linecc(4))
+                    Dim bandRed As Integer = Integer.Parse(linecc(5))
+                    Dim bandGreen As Integer = Integer.Parse(linecc(6))
+                    Dim bandBlue As Integer = Integer.Parse(linecc(7))
+                    TrackBar1.Value = columnAlpha
+                    TrackBar2.Value = columnRed
+                    TrackBar3.Value = columnGreen
+                    TrackBar4.Value = columnBlue
+                    TrackBar5.Value = bandAlpha
+                    TrackBar6.Value = bandRed
+                    TrackBar7.Value = bandGreen
+                    TrackBar8.Value = bandBlue
                     ' Color.FromArgb takes alpha, red, green, blue in that order, so TrackBar1 and
                     ' TrackBar5 set the alpha. Each value must be 0 to 255, and within the TrackBar's
                     ' Minimum and Maximum, or the assignment throws.

@@ -367,15 +367,14 @@ Partial Public Class formView
         Dim reader As New System.IO.StreamReader("setting.doc", System.Text.Encoding.Default)
         Dim tex As String
 
-        Dim allowWeekday As Integer
-        Dim allowWeekData As Integer
-        Dim allowonetime As Integer
-        Dim allowTimeData As Integer
-        Dim xtimeData As Integer
-        Dim shigenData As Integer
-        Dim yonhouData As Integer
-        Dim monthtimeData As Integer
-        Dim fonts As String
+        Dim columnAlpha As Integer
+        Dim columnRed As Integer
+        Dim columnGreen As Integer
+        Dim columnBlue As Integer
+        Dim bandAlpha As Integer
+        Dim bandRed As Integer
+        Dim bandGreen As Integer
+        Dim bandBlue As Integer
 
         Try
             While reader.EndOfStream = False
@@ -393,26 +392,25 @@ Partial Public Class formView
                 Label42.Text = linecc(7)
                 Label48.Text = linecc(8)
 
-                allowWeekday = Integer.Parse(Label35.Text)
-                allowWeekData = Integer.Parse(linecc(1))
-                allowonetime = Integer.Parse(linecc(2))
-                allowTimeData = Integer.Parse(linecc(3))
-                xtimeData = Integer.Parse(linecc(4))
-                shigenData = Integer.Parse(linecc(5))
-                yonhouData = Integer.Parse(linecc(6))
-                monthtimeData = Integer.Parse(linecc(7))
-                fonts = linecc(8)
+                columnAlpha = Integer.Parse(Label35.Text)
+                columnRed = Integer.Parse(linecc(1))
+                columnGreen = Integer.Parse(linecc(2))
+                columnBlue = Integer.Parse(linecc(3))
+                bandAlpha = Integer.Parse(linecc(4))
+                bandRed = Integer.Parse(linecc(5))
+                bandGreen = Integer.Parse(linecc(6))
+                bandBlue = Integer.Parse(linecc(7))
 
                 ' A value outside a trackbar's Minimum–Maximum throws here, so the labels may
                 ' already show the file's values while the trackbars do not.
-                TrackBar1.Value = allowWeekday
-                TrackBar2.Value = allowWeekData
-                TrackBar3.Value = allowonetime
-                TrackBar4.Value = allowTimeData
-                TrackBar5.Value = xtimeData
-                TrackBar6.Value = shigenData
-                TrackBar7.Value = yonhouData
-                TrackBar8.Value = monthtimeData
+                TrackBar1.Value = columnAlpha
+                TrackBar2.Value = columnRed
+                TrackBar3.Value = columnGreen
+                TrackBar4.Value = columnBlue
+                TrackBar5.Value = bandAlpha
+                TrackBar6.Value = bandRed
+                TrackBar7.Value = bandGreen
+                TrackBar8.Value = bandBlue
 
                 PictureBox4.BackColor = Color.FromArgb(TrackBar1.Value, TrackBar2.Value, TrackBar3.Value, TrackBar4.Value)
                 PictureBox5.BackColor = Color.FromArgb(TrackBar5.Value, TrackBar6.Value, TrackBar7.Value, TrackBar8.Value)
