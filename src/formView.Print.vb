@@ -459,7 +459,7 @@ Partial Public Class formView
 
         Dim b As Integer
         Dim strx2(30, 7) As Double
-        Dim recentsales2(30, 1) As String
+        Dim strk2(30, 1) As String
 
         For xx = 0 To 30 Step 1
 
@@ -475,8 +475,8 @@ Partial Public Class formView
                 strx2(n0, 6) = strA(xx, 6)
                 strx2(n0, 7) = strA(xx, 7)
 
-                recentsales2(n0, 1) = strk(xx, 2)
-                recentsales2(n0, 0) = strk(xx, 1)
+                strk2(n0, 1) = strk(xx, 2)
+                strk2(n0, 0) = strk(xx, 1)
 
                 n0 = n0 + 1
             End If
@@ -503,17 +503,17 @@ Partial Public Class formView
 
         For b = 0 To n0 - 1 Step 1
 
-            dt4 = DateTime.Parse(recentsales2(b, 0))
+            dt4 = DateTime.Parse(strk2(b, 0))
 
             ' The weekday in the "(ddd)" format comes from the current culture.
             Dim str3 As DateTime = dt4.ToShortDateString()
             Dim str4 = str3.ToString("yyyy/MM/dd(ddd)")
 
             ' Notes are cut to 20 characters so they fit the last column.
-            If recentsales2(b, 1).Length > 20 Then
-                str5 = recentsales2(b, 1).Substring(0, 20)
+            If strk2(b, 1).Length > 20 Then
+                str5 = strk2(b, 1).Substring(0, 20)
             Else
-                str5 = recentsales2(b, 1)
+                str5 = strk2(b, 1)
             End If
 
 
@@ -604,13 +604,6 @@ Partial Public Class formView
         ' Picking a folder clears the data set before reloading, so rows from the last folder do
         ' not stay.
         path2 = ComboBox1.Text
-
-        Dim path As String = path2 + "BPData.csv"
-        Dim path4 As String = "/\" + path
-
-
-        Dim FileExists4 As String
-        FileExists4 = My.Computer.FileSystem.DirectoryExists(path4)
 
         DataSet1.Clear()
 

@@ -77,7 +77,6 @@ Partial Public Class formView
     Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
 
 
-        Dim name1 As String = ListBox1.SelectedItem
         Dim newname As String
         newname = TextBox1.Text
 
@@ -159,12 +158,6 @@ Partial Public Class formView
         name2 = ListBox1.SelectedItem
         Dim newfile2 As String = ".\" + name2 + "BPData.csv"
 
-
-        Dim fi, fj As Integer
-        Dim ex As String
-        fi = 0
-        fj = 0
-        ex = My.Computer.FileSystem.FileExists(newfile2)
         If ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("削除する名前を選んでください", "エラー", MessageBoxButtons.OK)
         Else
@@ -188,7 +181,6 @@ Partial Public Class formView
                 indxBPData = filepath.IndexOf("BPData")
 
                 indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
-                fj = filepath.IndexOf("_")
                 fileName = filepath.Remove(0, indxSeparator + 1)
                 personName = fileName.Remove(indxBPData - indxSeparator - 1)
                 ComboBox1.Items.Add(personName)
@@ -218,9 +210,6 @@ Partial Public Class formView
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-
-        Dim name1 As String
-        name1 = ListBox1.SelectedItem
 
         name2 = ListBox1.SelectedItem
         ' ListBox1.Text is the selected entry's text, so main.txt receives the same name shown in
@@ -449,40 +438,25 @@ Partial Public Class formView
         name2 = ListBox1.SelectedItem
         Dim newfile2 As String = ".\" + name2 + "BPData.csv"
 
-
-        Dim fi, fj As Integer
-        Dim ex As String
-        fi = 0
-        fj = 0
-        ex = My.Computer.FileSystem.FileExists(newfile2)
         If ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("コピーする名前を選んでください", "エラー", MessageBoxButtons.OK)
         Else
             Dim result As DialogResult = MessageBox.Show(name2 + "をコピーします", "コピーの作成", MessageBoxButtons.OKCancel, MessageBoxIcon.None, MessageBoxDefaultButton.Button2)
             If result <> DialogResult.OK Then Exit Sub
 
-            Dim sara As Object
-
             ' The copy's suffix is year, month and day, month and day padded to two digits, with
             ' the first two year digits removed: 2026/1/11 gives 260111 and 2026/11/1 gives 261101.
             Dim dt As Date = Date.Now
-            Dim step1 As String
-            Dim step11 = dt.Year.ToString
-            step1 = step11
-            Dim step12 = dt.Month.ToString("00")
-            step1 = step1 + step12
-            Dim step13 = dt.Day.ToString("00")
-            step1 = step1 + step13
-            Dim sieze As String = step1.ToString
-            sara = sieze.Remove(0, 2)
-            Dim newfile3 As Object = ".\" + name2 & sara & "BPData.csv"
-            Dim newefile4 As Object = name2 & sara
+            Dim yearMonthDay As String = dt.Year.ToString + dt.Month.ToString("00") + dt.Day.ToString("00")
+            Dim suffix As String = yearMonthDay.Remove(0, 2)
+            Dim newfile3 As String = ".\" + name2 & suffix & "BPData.csv"
+            Dim copyName As String = name2 & suffix
             ' Overwrite is True, so a second copy of the same record on the same day replaces the
             ' first one.
             System.IO.File.Copy(newfile2, newfile3, True)
             LoadData()
 
-            MessageBox.Show(name2 + "のコピーとして" & newefile4 & "を作成しました", "コピー", MessageBoxButtons.OK)
+            MessageBox.Show(name2 + "のコピーとして" & copyName & "を作成しました", "コピー", MessageBoxButtons.OK)
             Dim filepath As String
             filepath = ".\main.txt"
             Dim indxBPData As Integer
@@ -498,7 +472,6 @@ Partial Public Class formView
                 indxBPData = filepath.IndexOf("BPData")
 
                 indxSeparator = filepath.LastIndexOfAny("\/".ToCharArray())
-                fj = filepath.IndexOf("_")
                 fileName = filepath.Remove(0, indxSeparator + 1)
                 personName = fileName.Remove(indxBPData - indxSeparator - 1)
                 ComboBox1.Items.Add(personName)
@@ -510,8 +483,8 @@ Partial Public Class formView
             ' If the copied record was the main one, main.txt now points at the new copy instead
             ' of the original.
             If name2 = str Then
-                My.Computer.FileSystem.WriteAllText(".\main.txt", newefile4, False, System.Text.Encoding.Default)
-                str = newefile4
+                My.Computer.FileSystem.WriteAllText(".\main.txt", copyName, False, System.Text.Encoding.Default)
+                str = copyName
             End If
             ComboBox1.Text = str  'メインファイル表示
 
