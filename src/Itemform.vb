@@ -100,37 +100,37 @@ Public Class Itemform
         MonthCalendar1.SetDate(nowDate)
 
         ' Zero means not entered and is shown as an empty box.
-        If BW = "0" Then
+        If BW = 0 Then
             bodyWeight.Text = ""
         Else
             bodyWeight.Text = BW.ToString
         End If
-        If SBPAM1 = "0" Then
+        If SBPAM1 = 0 Then
             SBPAM.Text = ""
         Else
             SBPAM.Text = SBPAM1.ToString
         End If
-        If DBPAM1 = "0" Then
+        If DBPAM1 = 0 Then
             DBPAM.Text = ""
         Else
             DBPAM.Text = DBPAM1.ToString
         End If
-        If HRAM1 = "0" Then
+        If HRAM1 = 0 Then
             HRAM.Text = ""
         Else
             HRAM.Text = HRAM1.ToString
         End If
-        If SBPPM1 = "0" Then
+        If SBPPM1 = 0 Then
             SBPPM.Text = ""
         Else
             SBPPM.Text = SBPPM1.ToString
         End If
-        If DBPPM1 = "0" Then
+        If DBPPM1 = 0 Then
             DBPPM.Text = ""
         Else
             DBPPM.Text = DBPPM1.ToString
         End If
-        If HRPM1 = "0" Then
+        If HRPM1 = 0 Then
             HRPM.Text = ""
         Else
             HRPM.Text = HRPM1.ToString
@@ -251,8 +251,8 @@ Public Class Itemform
                         End If
                         TextBox.ForeColor = Color.Black
                         TextBox.Font = New System.Drawing.Font("MS UI Gothic", 12, FontStyle.Regular)
-                        TextBox.Text = result(8).ToString
-                        m8 = result(8).ToString
+                        TextBox.Text = result(8)
+                        m8 = result(8)
                         ' Zero-based row index of the match. The loop does not stop, so with duplicate
                         ' rows for a date the last one wins for the fields, m1 to m8 and rrok.
                         rrok = rro

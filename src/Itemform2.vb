@@ -56,35 +56,34 @@ Public Class Itemform2
         InitializeComponent()
         '画面上の初期表示
         MonthCalendar1.SetDate(nowDate)
-        ' Zero means "not recorded", so it is shown as a blank box rather than "0". The comparison
-        ' against "0" converts the string to a number, so this tests BW = 0.
-        If BW = "0" Then
+        ' Zero means "not recorded", so it is shown as a blank box rather than "0".
+        If BW = 0 Then
             bodyWeight.Text = ""
         Else : bodyWeight.Text = BW.ToString '体重
 
         End If
-        If SBPAM1 = "0" Then
+        If SBPAM1 = 0 Then
             SBPAM.Text = "" '血圧午前最大
         Else : SBPAM.Text = SBPAM1.ToString
 
         End If
-        If DBPAM1 = "0" Then
+        If DBPAM1 = 0 Then
             DBPAM.Text = "" '血圧午前最小
         Else : DBPAM.Text = DBPAM1.ToString
         End If
-        If HRAM1 = "0" Then
+        If HRAM1 = 0 Then
             HRAM.Text = "" '脈拍午前
         Else : HRAM.Text = HRAM1.ToString
         End If
-        If SBPPM1 = "0" Then
+        If SBPPM1 = 0 Then
             SBPPM.Text = "" '血圧午後最大
         Else : SBPPM.Text = SBPPM1.ToString
         End If
-        If DBPPM1 = "0" Then
+        If DBPPM1 = 0 Then
             DBPPM.Text = ""  '血圧午後最小
         Else : DBPPM.Text = DBPPM1.ToString
         End If
-        If HRPM1 = "0" Then
+        If HRPM1 = 0 Then
             HRPM.Text = "" '脈拍午後
         Else : HRPM.Text = HRPM1.ToString
         End If

@@ -403,8 +403,8 @@ Partial Public Class formView
 
                 Dim i3 As Integer
                 i3 = 0
-                ' The string is compared as a number, and single-digit days shift 6 px right.
-                If hiduke3b < 10 Then
+                ' Single-digit days shift 6 px right.
+                If hiduke3a < 10 Then
                     i3 = 6
                 End If
                 ' x = (30 - day)*30 + 40 + i3, so day 0 lands at 940.

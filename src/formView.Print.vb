@@ -124,7 +124,7 @@ Partial Public Class formView
 
                     Dim sArray() As String = Line.Split(delimaChar, 9)  'CSVの基準（,）でデータを分割
 
-                    Dim dt As DateTime = DateTime.Parse(CStr(sArray(0)))  '第1パラメータを日付として解析
+                    Dim dt As DateTime = DateTime.Parse(sArray(0))  '第1パラメータを日付として解析
                     Dim ts As System.TimeSpan                    ' 時間差を示す構造体を作って
                     ts = dtTo.Subtract(dt)                      ' 現在の時間と与えた時間との差を計算
 
@@ -132,7 +132,7 @@ Partial Public Class formView
                     ' Dates are expected without a time of day. ts.Days truncates, so a record at
                     ' 08:00 on the end date gives 16 hours, Days 0 and dayCount -1, and is dropped
                     ' below.
-                    dayCount = Convert.ToDouble(ts.Days) - 1      ' 時間差を日数に変換して表示（通算ではなく端数を切り捨て）
+                    dayCount = ts.Days - 1      ' 時間差を日数に変換して表示（通算ではなく端数を切り捨て）
                     strj = strD + "," + CStr(dayCount)
                     strD = strj
 
@@ -423,12 +423,12 @@ Partial Public Class formView
 
         Next
 
-        Dim month As Integer = CInt(dt3.Month.ToString()) '現在の月を取得、その後int型に変換
+        Dim month As Integer = dt3.Month '現在の月を取得
 
         Dim beforeMonth As Integer = month - 1 '1か月前の月を表示してみる
         If beforeMonth = 0 Then beforeMonth = 12
 
-        Dim day As Integer = CInt(dt3.Day.ToString()) '現在の日を取得
+        Dim day As Integer = dt3.Day '現在の日を取得
 
         ' On the 31st the 31 days shown are the 1st to the 31st of one month, so both labels give
         ' the same month.
@@ -506,8 +506,7 @@ Partial Public Class formView
             dt4 = DateTime.Parse(strk2(b, 0))
 
             ' The weekday in the "(ddd)" format comes from the current culture.
-            Dim str3 As DateTime = dt4.ToShortDateString()
-            Dim str4 = str3.ToString("yyyy/MM/dd(ddd)")
+            Dim str4 = dt4.ToString("yyyy/MM/dd(ddd)")
 
             ' Notes are cut to 20 characters so they fit the last column.
             If strk2(b, 1).Length > 20 Then

@@ -270,7 +270,7 @@ Partial Public Class formView
                         Integer.Parse(t(5)),
                         Integer.Parse(t(6)),
                         Integer.Parse(t(7)),
-                        t(8).ToString)
+                        t(8))
                 Loop
             End Using
         End If
@@ -545,7 +545,7 @@ Partial Public Class formView
                     hppmsum = hppmsum + Integer.Parse(t(7))
                     countaram = countaram + 1
                     Dim tsum As TimeSpan = tday.Subtract(DateTime.Parse(t(0)))
-                    Dim tsum2 As Integer = CInt(Convert.ToDouble(tsum.Days))
+                    Dim tsum2 As Integer = tsum.Days
                     If tsum2 <= 30 Then
 
                         weightsum = weightsum + Double.Parse(t(1))
@@ -620,7 +620,7 @@ Partial Public Class formView
                     ' is inside the window, while 2/28 gives 31 and is outside. Future dates give
                     ' negative values and are always inside.
                     Dim tsum As TimeSpan = tday.Subtract(DateTime.Parse(t(0)))
-                    Dim tsum2 As Integer = CInt(Convert.ToDouble(tsum.Days))
+                    Dim tsum2 As Integer = tsum.Days
                     If tsum2 <= 30 Then
 
                         weightsum = weightsum + Double.Parse(t(1))
